@@ -3,7 +3,7 @@ Imports System.Threading
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Public WithEvents SerialEve As Ap_D304_Com.Class1
+    Public WithEvents SerialEve As Global.Serial.Com.SerialProtocol
 
 #Region "Eventos Do Formulário"
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
@@ -52,7 +52,7 @@ Partial Public Class Form1
 
         If Not (My.Settings.Demo_Mode) Then
 
-            Serial = New Ap_D304_Com.Class1
+            Serial = New Global.Serial.Com.SerialProtocol
             SerialEve = Serial
             Serial.ConectaSerial("Nenhuma")
             For i = 0 To 50
@@ -392,7 +392,7 @@ Partial Public Class Form1
                 copy.ImportRow(Data_Eventos.Rows(i))
             Next
             Data_Eventos.Clear()
-            Data_Eventos = copy
+            Data_Eventos.Merge(copy)
 
             Ds.WriteXml(Arq_Eventos, XmlWriteMode.WriteSchema)
         End If

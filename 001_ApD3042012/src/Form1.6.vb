@@ -457,7 +457,7 @@ Partial Public Class Form1
         Else
             TxProc(Processos.P_SETOR_ON)
             If Setor_selecionado >= 0 Then
-                Registra_Ap(Data_Setores.Rows(Setor_selecionado)("Nome") + " ligado")
+                Registra_Ap(Data_Setores.Rows(D161_Eventos(Setor_selecionado + 1) - 1)("Nome") + " ligado")
             End If
             ' With no setor selected (-1) this writes demo slot 0.
             Demo_D161_desligado(Setor_selecionado + 1) = 0
@@ -471,7 +471,7 @@ Partial Public Class Form1
         Else
             TxProc(Processos.P_SETOR_OFF)
             If Setor_selecionado >= 0 Then
-                Registra_Ap(Data_Setores.Rows(Setor_selecionado)("Nome") + " desligado")
+                Registra_Ap(Data_Setores.Rows(D161_Eventos(Setor_selecionado + 1) - 1)("Nome") + " desligado")
             End If
             Demo_D161_desligado(Setor_selecionado + 1) = 1
         End If

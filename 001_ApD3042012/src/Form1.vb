@@ -178,7 +178,7 @@ Partial Public Class Form1
     ''' Serial is created together with the form. SerialEve has no initializer, so it stays Nothing
     ''' and its Handles procedures receive no events until an instance is assigned to it.
     ''' </summary>
-    Public Serial As New Ap_D304_Com.Class1
+    Public Serial As New Global.Serial.Com.SerialProtocol
     ''' <summary>
     ''' Chr maps codes above 127 through the current ANSI code page, so the two characters produced
     ''' here depend on the system's regional settings.

@@ -89,7 +89,7 @@ Partial Public Class Help1
     Private Sub Label1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
         Label33.MouseHover, Label23.MouseHover, Label22.MouseHover, Label21.MouseHover, Label20.MouseHover, Label17.MouseHover, _
         Label12.MouseHover, Label11.MouseHover, Label10.MouseHover, Label6.MouseHover, Label3.MouseHover, Label2.MouseHover, _
-        Label1.MouseHover
+        Label1.MouseHover, Label45.MouseHover, Label57.MouseHover, Label60.MouseHover, Label61.MouseHover
         ' Only the labels in the Handles list get the underline; other labels on the pages keep
         ' their font while hovered.
         Dim NewFont As New Font("Microsoft Sans Serif", 12, FontStyle.Bold Or FontStyle.Underline)
@@ -106,7 +106,7 @@ Partial Public Class Help1
     Private Sub Label1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
         Label33.MouseLeave, Label23.MouseLeave, Label22.MouseLeave, Label21.MouseLeave, Label20.MouseLeave, Label17.MouseLeave, _
         Label12.MouseLeave, Label11.MouseLeave, Label10.MouseLeave, Label6.MouseLeave, Label3.MouseLeave, Label2.MouseLeave, _
-        Label1.MouseLeave
+        Label1.MouseLeave, Label45.MouseLeave, Label57.MouseLeave, Label60.MouseLeave, Label61.MouseLeave
 
         ' Same family and size as the hover font, without the underline, so the link text does not
         ' change width as the mouse leaves.
@@ -123,7 +123,7 @@ Partial Public Class Help1
         Me.Close()
     End Sub
 
-    Private Sub Help1_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Help1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Only direct children of the form are visited, so only the page panels get docked; a
         ' panel nested inside a page keeps its layout. The ctrl variable is typed Object, so Dock
         ' is resolved at run time.
@@ -289,5 +289,38 @@ Partial Public Class Help1
         Call Ap_Help(7)
     End Sub
 
+
+    ''' <summary>
+    ''' Links of pages 2, 3, 4, 7 and 9 to their topics, and the back buttons of those topics.
+    ''' </summary>
+    Private Sub Links_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        Label10.Click, Label12.Click, Label17.Click, Label20.Click, Label21.Click, Label22.Click, Label45.Click, _
+        Label57.Click, Label60.Click, Label61.Click
+        Select Case CType(sender, Label).Name
+            Case "Label10" : Ap_Help(9)
+            Case "Label12" : Ap_Help(13)
+            Case "Label17" : Ap_Help(14)
+            Case "Label20" : Ap_Help(15)
+            Case "Label21" : Ap_Help(16)
+            Case "Label22" : Ap_Help(17)
+            Case "Label45" : Ap_Help(8)
+            Case "Label57" : Ap_Help(10)
+            Case "Label60" : Ap_Help(11)
+            Case "Label61" : Ap_Help(12)
+        End Select
+    End Sub
+
+    Private Sub Voltar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+        Button6.Click, Button7.Click, Button8.Click, Button9.Click, Button10.Click, Button11.Click, Button12.Click, _
+        Button13.Click, Button14.Click, Button15.Click, Button16.Click, Button17.Click
+        Select Case CType(sender, Button).Name
+            Case "Button6", "Button8", "Button12" : Ap_Help(4)
+            Case "Button7" : Ap_Help(7)
+            Case "Button9", "Button10", "Button11" : Ap_Help(9)
+            Case "Button13" : Ap_Help(2)
+            Case "Button14", "Button15", "Button16" : Ap_Help(3)
+            Case "Button17" : Ap_Help(1)
+        End Select
+    End Sub
 
 End Class

@@ -18,7 +18,7 @@ namespace Serial.Com
     public class SerialProtocol : ISerialProtocol
     {
         private SerialPort _SerialPort;
-        public byte[] Dados;
+        public int[] Dados;
         public string Str_Rx;
         public string Str_Ok;
         public byte Dword_U;
@@ -33,10 +33,13 @@ namespace Serial.Com
 
         private ISerialProtocol.RecebidoEventHandler RecebidoEvent;
 
+        // Mono raises no DataReceived: there this timer hands what arrives to the same handler.
+        private System.Threading.Timer _Leitura;
+
         public SerialProtocol()
         {
             SerialPort = new SerialPort();
-            Dados = new byte[256];
+            Dados = new int[256];
             Str_Rx = "";
             Str_Ok = "";
         }
@@ -122,6 +125,10 @@ namespace Serial.Com
                 port.Encoding = System.Text.Encoding.Default;
                 port.Handshake = Handshake.None;
                 SerialPort.Open();
+                if (Type.GetType("Mono.Runtime") != null && _Leitura == null)
+                {
+                    _Leitura = new System.Threading.Timer(Leitura, null, 50, System.Threading.Timeout.Infinite);
+                }
                 return Porta;
             }
             catch (Exception)
@@ -191,6 +198,21 @@ namespace Serial.Com
             catch (Exception)
             {
             }
+        }
+
+        private void Leitura(object estado)
+        {
+            try
+            {
+                if (SerialPort.IsOpen && SerialPort.BytesToRead > 0)
+                {
+                    SerialPort_DataReceived(SerialPort, null);
+                }
+            }
+            catch (Exception)
+            {
+            }
+            _Leitura.Change(50, System.Threading.Timeout.Infinite);
         }
 
         public string RxProt_CHG(string Data_Str)

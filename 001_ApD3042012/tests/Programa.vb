@@ -1,0 +1,116 @@
+Imports System.Threading
+Imports System.Reflection
+
+''' <summary>
+''' Runs the program on one UI thread, as its own start does, and reaches its forms there: the
+''' default instances (My.Forms) belong to that thread.
+''' </summary>
+Public Module Programa
+
+    Private Contexto As Control
+    Public ReadOnly Mensagens As New List(Of String)
+    ''' <summary>Exceptions that reached the program's message loop.</summary>
+    Public ReadOnly Erros As New List(Of String)
+    Private ReadOnly Acoes As New List(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
+
+    Private Sub Inicia()
+        If Contexto IsNot Nothing Then Exit Sub
+        Dim Pronto As New ManualResetEvent(False)
+        Dim Criado As Control = Nothing
+        Dim Hilo As New Thread(Sub()
+                                   AddHandler Application.ThreadException, Sub(o, e) Erros.Add(e.Exception.ToString())
+                                   Criado = New Control()
+                                   Criado.CreateControl()
+                                   Dim Vigia As New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+                                   AddHandler Vigia.Tick, AddressOf Vigia_Tick
+                                   Pronto.Set()
+                                   Application.Run()
+                               End Sub)
+        Hilo.SetApartmentState(ApartmentState.STA)
+        Hilo.IsBackground = True
+        Hilo.Start()
+        Pronto.WaitOne()
+        Contexto = Criado
+    End Sub
+
+    ''' <summary>Runs on the UI thread and returns what the function gives.</summary>
+    Public Function NaTela(Of T)(ByVal f As Func(Of T)) As T
+        Inicia()
+        Return CType(Contexto.Invoke(f), T)
+    End Function
+
+    Public Sub NaTela(ByVal a As Action)
+        Inicia()
+        Contexto.Invoke(a)
+    End Sub
+
+    ''' <summary>The next form of type T that opens gets the action (a modal one as well).</summary>
+    Public Sub Quando(Of T As Form)(ByVal a As Action(Of T))
+        SyncLock Acoes
+            Acoes.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(Function(f) TypeOf f Is T, Sub(f) a(CType(f, T))))
+        End SyncLock
+    End Sub
+
+    ' Message boxes are answered with Resposta and their text kept in Mensagens.
+    Public Resposta As DialogResult = DialogResult.OK
+
+    Private Sub Vigia_Tick(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Visible Then Continue For
+            If f.GetType().Name = "MessageBoxForm" Then
+                Dim Campo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Mensagens.Add(CStr(Campo.GetValue(f)))
+                f.DialogResult = Resposta
+                Exit Sub
+            End If
+            Dim Achou As KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)) = Nothing
+            SyncLock Acoes
+                Achou = Acoes.FirstOrDefault(Function(p) p.Key(f))
+                If Achou.Key IsNot Nothing Then Acoes.Remove(Achou)
+            End SyncLock
+            If Achou.Key IsNot Nothing Then
+                Achou.Value.Invoke(f)
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    ''' <summary>The main form, started and logged in as administrador when it is not running.</summary>
+    Public Function App() As Form1
+        Return NaTela(Function()
+                          Dim F As Form1 = Global.Ap_D304_2012.My.MyProject.Forms.Form1
+                          If Not F.Visible Then
+                              Quando(Of LoginForm1)(Sub(l) Entra(l, "administrador", "123456"))
+                              F.Show()
+                              If Erros.Count > 0 Then Throw New Exception(String.Join(vbLf, Erros))
+                          End If
+                          Return F
+                      End Function)
+    End Function
+
+    Public Sub Entra(ByVal Login As LoginForm1, ByVal Usuario As String, ByVal Senha As String)
+        Login.UsernameTextBox.Text = Usuario
+        Login.PasswordTextBox.Text = Senha
+        Login.OK.PerformClick()
+    End Sub
+
+    ''' <summary>Lets the program's timers run for the given time.</summary>
+    Public Sub Espera(ByVal Ms As Integer)
+        Thread.Sleep(Ms)
+        NaTela(Sub() Application.DoEvents())
+    End Sub
+
+    ''' <summary>Raises a protected On... event method of a control, as a click or hover does.</summary>
+    Public Sub Evento(ByVal c As Control, ByVal Nome As String, Optional ByVal Args As EventArgs = Nothing)
+        NaTela(Sub() c.GetType().GetMethod(Nome, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {If(Args Is Nothing, GetType(EventArgs), Args.GetType())}, Nothing).Invoke(c, {If(Args, EventArgs.Empty)}))
+    End Sub
+
+    Public Function Ultimo_Evento() As String
+        Return NaTela(Function() CStr(App().Data_Eventos.Rows(App().Data_Eventos.Rows.Count - 1)("Evento")))
+    End Function
+
+    Public Function Eventos() As List(Of String)
+        Return NaTela(Function() App().Data_Eventos.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Evento"))).ToList())
+    End Function
+
+End Module
