@@ -7,6 +7,9 @@ Public Class Form5
         DataGridView1.ReadOnly = True
         DataGridView1.DataSource = Form1.Data_Eventos
         DataGridView1.Columns("Id").Visible = False
+    End Sub
+
+    Private Sub Form5_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Mostra_Ultimo()
     End Sub
 

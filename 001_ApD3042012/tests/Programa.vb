@@ -44,15 +44,42 @@ Public Module Programa
         Contexto.Invoke(a)
     End Sub
 
-    ''' <summary>The next form of type T that opens gets the action (a modal one as well).</summary>
-    Public Sub Quando(Of T As Form)(ByVal a As Action(Of T))
+    ''' <summary>
+    ''' The next form of type T that opens (a modal one as well) gets the action, once Pronto says so.
+    ''' </summary>
+    Public Sub Quando(Of T As Form)(ByVal a As Action(Of T), Optional ByVal Pronto As Func(Of T, Boolean) = Nothing)
         SyncLock Acoes
-            Acoes.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(Function(f) TypeOf f Is T, Sub(f) a(CType(f, T))))
+            Acoes.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(
+                Function(f) TypeOf f Is T AndAlso (Pronto Is Nothing OrElse Pronto(CType(f, T))), Sub(f) a(CType(f, T))))
         End SyncLock
     End Sub
 
-    ' Message boxes are answered with Resposta and their text kept in Mensagens.
+    ''' <summary>Runs on the UI thread after the current event, so a modal dialog it opens does not block.</summary>
+    Public Sub Depois(ByVal a As Action)
+        Inicia()
+        Contexto.BeginInvoke(New Action(Sub()
+                                             Try
+                                                 a()
+                                             Catch ex As Exception
+                                                 Erros.Add(ex.ToString())
+                                             End Try
+                                         End Sub))
+    End Sub
+
+    ''' <summary>Waits up to Ms for the condition, checked on the UI thread.</summary>
+    Public Function Ate(ByVal Condicao As Func(Of Boolean), Optional ByVal Ms As Integer = 10000) As Boolean
+        Dim Limite As Date = Date.Now.AddMilliseconds(Ms)
+        Do
+            If NaTela(Condicao) Then Return True
+            Thread.Sleep(50)
+        Loop While Date.Now < Limite
+        Return False
+    End Function
+
+    ' Message boxes are answered with Resposta and their text kept in Mensagens; input boxes get the
+    ' next text of Entradas (Cancel when it is empty).
     Public Resposta As DialogResult = DialogResult.OK
+    Public ReadOnly Entradas As New Queue(Of String)
 
     Private Sub Vigia_Tick(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
@@ -61,6 +88,15 @@ Public Module Programa
                 Dim Campo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Mensagens.Add(CStr(Campo.GetValue(f)))
                 f.DialogResult = Resposta
+                Exit Sub
+            End If
+            If f.GetType() Is GetType(Form) AndAlso f.Controls.OfType(Of TextBox).Any() Then
+                If Entradas.Count > 0 Then
+                    f.Controls.OfType(Of TextBox).First().Text = Entradas.Dequeue()
+                    f.DialogResult = DialogResult.OK
+                Else
+                    f.DialogResult = DialogResult.Cancel
+                End If
                 Exit Sub
             End If
             Dim Achou As KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)) = Nothing
@@ -75,11 +111,22 @@ Public Module Programa
         Next
     End Sub
 
+    Private Iniciado As Boolean
+    ''' <summary>The program's folder: the sample map and the files it writes.</summary>
+    Public ReadOnly Pasta As String = IO.Path.GetDirectoryName(GetType(Form1).Assembly.Location)
+
     ''' <summary>The main form, started and logged in as administrador when it is not running.</summary>
     Public Function App() As Form1
         Return NaTela(Function()
                           Dim F As Form1 = Global.Ap_D304_2012.My.MyProject.Forms.Form1
                           If Not F.Visible Then
+                              If Not Iniciado Then
+                                  ' The first start of the run begins as a first start of the program.
+                                  For Each Arquivo As String In {"Data_CFG_Setores.xml", "Data_CFG_Saidas.xml", "Data_CFG_Sirenes.xml", "Data_CFG_Saidas_Reset.xml", "Dataus.000", "Email_Origem.xml", "Email_Destino.xml", "Email_Mensagem.xml", "Data_Eventos.xml"}
+                                      IO.File.Delete(IO.Path.Combine(Pasta, Arquivo))
+                                  Next
+                                  Iniciado = True
+                              End If
                               Quando(Of LoginForm1)(Sub(l) Entra(l, "administrador", "123456"))
                               F.Show()
                               If Erros.Count > 0 Then Throw New Exception(String.Join(vbLf, Erros))
@@ -106,11 +153,28 @@ Public Module Programa
     End Sub
 
     Public Function Ultimo_Evento() As String
-        Return NaTela(Function() CStr(App().Data_Eventos.Rows(App().Data_Eventos.Rows.Count - 1)("Evento")))
+        Return NaTela(Function() CStr(App().Data_Eventos.AsEnumerable().Select(Function(r) r("Evento")).LastOrDefault()))
     End Function
 
     Public Function Eventos() As List(Of String)
         Return NaTela(Function() App().Data_Eventos.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Evento"))).ToList())
+    End Function
+
+    ''' <summary>Sectors 1 and 2 of the sample map on D161 1, inputs 1 and 2 (slots 1 and 2).</summary>
+    Public Sub Setores_No_D161_1()
+        NaTela(Sub()
+                   With App()
+                       .Data_CFG_Setores.Rows(0)("D161") = "1" : .Data_CFG_Setores.Rows(0)("Entrada") = "1"
+                       .Data_CFG_Setores.Rows(1)("D161") = "1" : .Data_CFG_Setores.Rows(1)("Entrada") = "2"
+                       .Load_D161_Eventos()
+                   End With
+               End Sub)
+        Assert.True(Ate(Function() App().Setores_D161(1) > 0 And App().Setores_D161(2) > 0))
+    End Sub
+
+    ''' <summary>A label of the map by its tag ("Lb1" sector 1, "Sd1" output 1).</summary>
+    Public Function Rotulo(ByVal Tag As String) As Label
+        Return NaTela(Function() App().Controls.OfType(Of Panel).First(Function(p) p.Visible).Controls.OfType(Of PictureBox).First().Controls.OfType(Of Label).First(Function(l) CStr(l.Tag) = Tag))
     End Function
 
 End Module

@@ -1,0 +1,68 @@
+Public Class ConfiguracaoTests
+
+    ' Opens a configuration screen through its menu item, edits its table and saves it.
+    Private Function Edita(Of T As Form_Tabela)(ByVal Item As Func(Of Form1, ToolStripMenuItem), ByVal Edicao As Action(Of DataTable)) As DataTable
+        Dim Tabela As DataTable = Nothing
+        Quando(Of T)(Sub(f)
+                         Tabela = CType(f.DataGridView1.DataSource, DataTable)
+                         Edicao(Tabela)
+                         f.ToolStripButton1.PerformClick()
+                     End Sub)
+        Depois(Sub() Item(App()).PerformClick())
+        Assert.True(Ate(Function() Tabela IsNot Nothing AndAlso Not Application.OpenForms.OfType(Of T).Any(Function(x) x.Visible)))
+        Return Tabela
+    End Function
+
+    <Fact>
+    Public Sub Setores_no_mapa_salva_o_D161_e_o_setor_fica_vivo()
+        Dim F As Form1 = App()
+        Dim Tabela = Edita(Of Form3)(Function(x) x.SetoresNoMapaToolStripMenuItem, Sub(t)
+                                                                                       t.Rows(1)("D161") = "1" : t.Rows(1)("Entrada") = "1"
+                                                                                       t.Rows(0)("D161") = "0"
+                                                                                   End Sub)
+        Assert.Same(NaTela(Function() F.Data_CFG_Setores), Tabela)
+        Assert.Equal(2, NaTela(Function() F.D161_Eventos(1)))
+        Dim Salvo As New DataTable("CfgSet")
+        Salvo.Columns.Add("Setor") : Salvo.Columns.Add("D161") : Salvo.Columns.Add("Entrada") : Salvo.Columns.Add("Nome")
+        Salvo.ReadXml(NaTela(Function() F.Arq_CFG_Setores))
+        Assert.Equal("1", Salvo.Rows(1)("D161"))
+        Assert.True(Ate(Function() F.Setores_D161(1) = 1 And F.Comunicacao_D161(1) > 0))
+        Assert.True(Ate(Function() Rotulo("Lb2").BackColor = Color.Blue))
+    End Sub
+
+    <Fact>
+    Public Sub Acionamentos_no_mapa_e_sirenes_salvam_suas_tabelas()
+        Dim F As Form1 = App()
+        Edita(Of Form9)(Function(x) x.AcionamentosNoMapaToolStripMenuItem, Sub(t)
+                                                                             t.Rows(1)("D161") = "2"
+                                                                             t.Rows(1)("Saida") = "1"
+                                                                         End Sub)
+        Assert.Contains("<D161>2</D161>", IO.File.ReadAllText(NaTela(Function() F.Arq_CFG_Saidas)))
+        Evento(Rotulo("Sd2"), "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Assert.Equal("Luz de emergência liga", Ultimo_Evento())
+        Assert.True(Ate(Function() (F.Saidas_Rx(0) And 4) <> 0))
+
+        Edita(Of Form10)(Function(x) x.ConfiguraSirenesToolStripMenuItem, Sub(t) t.Rows(0)("Saida") = "2")
+        Assert.Contains("<Saida>2</Saida>", IO.File.ReadAllText(NaTela(Function() F.Arq_CFG_Sirenes)))
+        Edita(Of Form10)(Function(x) x.ConfiguraSirenesToolStripMenuItem, Sub(t) t.Rows(0)("Saida") = "")
+        NaTela(Sub() F.ToolStripMenuItem6.PerformClick())
+    End Sub
+
+    <Fact>
+    Public Sub Saidas_que_resetam_setores_limpam_os_disparos_ao_desligar_a_saida()
+        Dim F As Form1 = App()
+        Edita(Of Form_Tabela)(Function(x) x.ToolStripMenuItem9, Sub(t) t.Rows(0)("Setores") = "1,2")
+        Assert.Contains("<Setores>1,2</Setores>", IO.File.ReadAllText(NaTela(Function() F.Arq_CFG_Saidas_Reset)))
+        Setores_No_D161_1()
+        NaTela(Sub()
+                   F.Data_CFG_Saidas.Rows(0)("D161") = "2" : F.Data_CFG_Saidas.Rows(0)("Saida") = "1"
+                   F.Disparos_D161(1) = 1 : F.Disparos_D161(2) = 1
+                   F.Saidas_Rx(0) = 4
+               End Sub)
+        Evento(Rotulo("Sd1"), "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Assert.Contains("Setores (1,2) resetados pela saida Sirene", Eventos())
+        Assert.Equal({0, 0}, NaTela(Function() {F.Disparos_D161(1), F.Disparos_D161(2)}))
+        Edita(Of Form_Tabela)(Function(x) x.ToolStripMenuItem9, Sub(t) t.Rows(0)("Setores") = "")
+    End Sub
+
+End Class

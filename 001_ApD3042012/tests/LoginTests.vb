@@ -1,0 +1,38 @@
+Public Class LoginTests
+
+    Private Sub Login(ByVal Usuario As String, ByVal Senha As String)
+        Quando(Of LoginForm1)(Sub(l) Depois(Sub() Entra(l, Usuario, Senha)))
+        NaTela(Sub() App().ToolStripMenuItem4.PerformClick())
+        Espera(300)
+    End Sub
+
+    <Fact>
+    Public Sub Login_da_as_permissoes_do_usuario_e_recusa_senha_errada()
+        Dim F As Form1 = App()
+        NaTela(Sub() F.Data_Users.Rows.Add(F.Crypt("operador"), F.Crypt("reset1"), 1))
+        Try
+            Mensagens.Clear()
+            Login("operador", "errada")
+            Assert.Contains("Usuário ou senha inválidos!", Mensagens)
+            Assert.Equal(255, NaTela(Function() F.log_Ok))
+            NaTela(Sub() Application.OpenForms.OfType(Of LoginForm1).First().Close())
+
+            Login("operador", "reset1")
+            Assert.Equal(1, NaTela(Function() F.log_Ok))
+            Assert.Equal("operador", NaTela(Function() F.ToolStripStatusLog.Text))
+
+            Mensagens.Clear()
+            NaTela(Sub() F.TodosLigadosToolStripMenuItem.PerformClick())
+            Assert.Contains("Este usuário não tem permissão para configurar a central!", Mensagens)
+            Assert.NotEqual("Todos os setores ligados", Ultimo_Evento())
+
+            NaTela(Sub() F.ToolStripButton12.PerformClick())
+            Assert.Equal("Reset do aplicativo", Ultimo_Evento())
+        Finally
+            Login("administrador", "123456")
+            NaTela(Sub() F.Data_Users.Rows.RemoveAt(F.Data_Users.Rows.Count - 1))
+        End Try
+        Assert.Equal(255, NaTela(Function() F.log_Ok))
+    End Sub
+
+End Class
