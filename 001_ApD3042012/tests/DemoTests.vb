@@ -40,7 +40,7 @@ Public Class DemoTests
         Dim F As Form1 = App()
         Setores_No_D161_1()
         NaTela(Sub() F.TodosDesligadosToolStripMenuItem.PerformClick())
-        Assert.True(Ate(Function() F.Setores_D161(1) = 5 And F.Setores_D161(2) = 5))
+        Assert.True(Ate(Function() F.Processo_PC = 0 And F.Setores_D161(1) = 5 And F.Setores_D161(2) = 5))
         NaTela(Sub() F.TodosLigadosToolStripMenuItem.PerformClick())
         Assert.True(Ate(Function() F.Setores_D161(1) = 1 And F.Setores_D161(2) = 1))
     End Sub

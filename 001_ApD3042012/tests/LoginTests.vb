@@ -15,16 +15,18 @@ Public Class LoginTests
             Login("operador", "errada")
             Assert.Contains("Usuário ou senha inválidos!", Mensagens)
             Assert.Equal(255, NaTela(Function() F.log_Ok))
-            NaTela(Sub() Application.OpenForms.OfType(Of LoginForm1).First().Close())
+            Assert.True(Ate(Function() Not Application.OpenForms.Cast(Of Form).Any(Function(j) j.GetType().Name = "MessageBoxForm")))
+            NaTela(Sub() Application.OpenForms.OfType(Of LoginForm1).First().Cancel.PerformClick())
 
             Login("operador", "reset1")
             Assert.Equal(1, NaTela(Function() F.log_Ok))
             Assert.Equal("operador", NaTela(Function() F.ToolStripStatusLog.Text))
 
             Mensagens.Clear()
-            NaTela(Sub() F.TodosLigadosToolStripMenuItem.PerformClick())
-            Assert.Contains("Este usuário não tem permissão para configurar a central!", Mensagens)
-            Assert.NotEqual("Todos os setores ligados", Ultimo_Evento())
+            Dim Registrados As Integer = Eventos().Count
+            Depois(Sub() F.TodosLigadosToolStripMenuItem.PerformClick())
+            Assert.True(Ate(Function() Mensagens.Contains("Este usuário não tem permissão para configurar a central!")))
+            Assert.Equal(Registrados, Eventos().Count)
 
             NaTela(Sub() F.ToolStripButton12.PerformClick())
             Assert.Equal("Reset do aplicativo", Ultimo_Evento())

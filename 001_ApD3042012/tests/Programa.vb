@@ -11,6 +11,7 @@ Public Module Programa
     Public ReadOnly Mensagens As New List(Of String)
     ''' <summary>Exceptions that reached the program's message loop.</summary>
     Public ReadOnly Erros As New List(Of String)
+    Private ReadOnly Atendidos As New HashSet(Of Form)
     Private ReadOnly Acoes As New List(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
 
     Private Sub Inicia()
@@ -73,7 +74,8 @@ Public Module Programa
             If NaTela(Condicao) Then Return True
             Thread.Sleep(50)
         Loop While Date.Now < Limite
-        Return False
+        Throw New TimeoutException("Mensagens: " & String.Join(" | ", Mensagens) & vbLf & "Erros: " & String.Join(vbLf, Erros) & vbLf & "Janelas: " &
+            String.Join(", ", NaTela(Function() Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name & If(f.Visible, "", " oculta") & If(f.Enabled, "", " desabilitada")).ToList())))
     End Function
 
     ' Message boxes are answered with Resposta and their text kept in Mensagens; input boxes get the
@@ -84,10 +86,15 @@ Public Module Programa
     Private Sub Vigia_Tick(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Visible Then Continue For
+            If Atendidos.Contains(f) Then Continue For
             If f.GetType().Name = "MessageBoxForm" Then
+                ' Answered with a click on its button, as a person answers it.
                 Dim Campo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Mensagens.Add(CStr(Campo.GetValue(f)))
-                f.DialogResult = Resposta
+                Dim Botoes = f.Controls.OfType(Of Button)()
+                Dim Botao As Button = If(Botoes.FirstOrDefault(Function(b) b.Text.Replace("&", "") = Resposta.ToString()), Botoes.First())
+                Atendidos.Add(f)
+                Contexto.BeginInvoke(New Action(Sub() Botao.PerformClick()))
                 Exit Sub
             End If
             If f.GetType() Is GetType(Form) AndAlso f.Controls.OfType(Of TextBox).Any() Then
@@ -119,6 +126,9 @@ Public Module Programa
     Public Function App() As Form1
         Return NaTela(Function()
                           Dim F As Form1 = Global.Ap_D304_2012.My.MyProject.Forms.Form1
+                          ' Mono can leave the main form disabled when dialogs are driven from here
+                          ' in quick succession; with no dialog open it is enabled again.
+                          If F.Visible AndAlso Not F.Enabled AndAlso Application.OpenForms.Count = 1 Then F.Enabled = True
                           If Not F.Visible Then
                               If Not Iniciado Then
                                   ' The first start of the run begins as a first start of the program.
@@ -128,8 +138,9 @@ Public Module Programa
                                   Iniciado = True
                               End If
                               Quando(Of LoginForm1)(Sub(l) Entra(l, "administrador", "123456"))
+                              Dim Antes As Integer = Erros.Count
                               F.Show()
-                              If Erros.Count > 0 Then Throw New Exception(String.Join(vbLf, Erros))
+                              If Erros.Count > Antes Then Throw New Exception(String.Join(vbLf, Erros.Skip(Antes)))
                           End If
                           Return F
                       End Function)
@@ -167,9 +178,10 @@ Public Module Programa
                        .Data_CFG_Setores.Rows(0)("D161") = "1" : .Data_CFG_Setores.Rows(0)("Entrada") = "1"
                        .Data_CFG_Setores.Rows(1)("D161") = "1" : .Data_CFG_Setores.Rows(1)("Entrada") = "2"
                        .Load_D161_Eventos()
+                       .TodosLigadosToolStripMenuItem.PerformClick()
                    End With
                End Sub)
-        Assert.True(Ate(Function() App().Setores_D161(1) > 0 And App().Setores_D161(2) > 0))
+        Assert.True(Ate(Function() App().Processo_PC = 0 And App().Setores_D161(1) = 1 And App().Setores_D161(2) = 1))
     End Sub
 
     ''' <summary>A label of the map by its tag ("Lb1" sector 1, "Sd1" output 1).</summary>

@@ -69,13 +69,15 @@ Public Class SaidasTests
     <Fact>
     Public Sub Restaura_central_pede_confirmacao_e_limpa_a_central()
         Dim F As Form1 = App()
+        Mensagens.Clear()
         Resposta = DialogResult.No
-        NaTela(Sub() F.LimpaCentralToolStripMenuItem.PerformClick())
+        Depois(Sub() F.LimpaCentralToolStripMenuItem.PerformClick())
+        Assert.True(Ate(Function() Mensagens.Count > 0))
         Espera(500)
         Assert.DoesNotContain("Central limpa", Eventos())
         Resposta = DialogResult.Yes
         Try
-            NaTela(Sub() F.LimpaCentralToolStripMenuItem.PerformClick())
+            Depois(Sub() F.LimpaCentralToolStripMenuItem.PerformClick())
             Assert.True(Ate(Function() Eventos().Contains("Central limpa")))
             Assert.True(Ate(Function() Ultimo_Evento() = "Reset do aplicativo"))
         Finally

@@ -1,0 +1,33 @@
+Public Class ProjetoTests
+
+    Private Function Copia(ByVal Origem As String, Optional ByVal Troca As String = Nothing) As String
+        Dim Pasta As String = IO.Path.Combine(IO.Path.GetTempPath(), "d304_" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(Pasta)
+        For Each Arquivo As String In {"Paineis.xml", "Setores.xml", "Saidas.xml", "Painel1.png"}
+            IO.File.Copy(IO.Path.Combine(Origem, Arquivo), IO.Path.Combine(Pasta, Arquivo))
+        Next
+        If Troca IsNot Nothing Then
+            Dim Setores As String = IO.Path.Combine(Pasta, "Setores.xml")
+            IO.File.WriteAllText(Setores, IO.File.ReadAllText(Setores).Replace("Setor 1 Recepção", Troca))
+        End If
+        Return Pasta
+    End Function
+
+    <Fact>
+    Public Sub Carrega_projeto_troca_o_mapa_e_o_novo_fica_apos_reiniciar()
+        Dim F As Form1 = App()
+        Dim Original As String = Copia(Pasta)
+        Try
+            NaTela(Sub() F.Carrega_Pasta(Copia(Pasta, "Sala de máquinas")))
+            Assert.Equal("Sala de máquinas", NaTela(Function() Rotulo("Lb1").Text))
+            Assert.Equal(1, NaTela(Function() F.Controls.OfType(Of Panel).Count()))
+
+            NaTela(Sub() F.Close())
+            Assert.Equal("Sala de máquinas", NaTela(Function() Rotulo("Lb1").Text))
+        Finally
+            NaTela(Sub() App().Carrega_Pasta(Original))
+        End Try
+        Assert.Equal("Setor 1 Recepção", NaTela(Function() Rotulo("Lb1").Text))
+    End Sub
+
+End Class
