@@ -367,12 +367,13 @@ Partial Public Class Form1
 #End Region
 
 #Region "Janelas e projeto"
+    ' Form2 and Help1 close by disposing themselves, so they open as windows of their own, not as dialogs.
     Private Sub ToolStripButton11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton11.Click
-        Form2.ShowDialog()
+        Form2.Show()
     End Sub
 
     Private Sub ToolStripButton18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton18.Click
-        Help1.ShowDialog()
+        Help1.Show()
     End Sub
 
     ''' <summary>

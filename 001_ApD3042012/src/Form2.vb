@@ -80,6 +80,9 @@ Public Class Form2
         Next
 
 
+        ' Mono repaints the grid only when asked to after a cell's style changes.
+        DataGridView1.Invalidate()
+
         ' Refreshed on each tick, so a new Max_D161 shows within a second.
         ToolStripButton3.Text = "Número máximo de D161 na rede -  " & Form1.Max_D161
 

@@ -30,6 +30,7 @@ Public Class AjudaTests
                              h.ToolStripButton3.PerformClick()
                          End Sub)
         NaTela(Sub() App().ToolStripButton18.PerformClick())
+        Assert.True(Ate(Function() Paginas.Count = 15))
         Assert.Equal({"Panel18", "Panel1", "Panel4", "Panel7", "Panel8", "Panel7", "Panel4", "Panel9", "Panel12", "Panel9", "Panel4", "Panel1", "Panel3", "Panel17", "Panel3"}, Paginas)
         Assert.True(Sublinhado)
     End Sub
