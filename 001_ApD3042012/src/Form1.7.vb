@@ -106,7 +106,11 @@ Partial Public Class Form1
         Serial.Dados(1) = &HFE
         Serial.Dados(2) = Tipo
         Dados.CopyTo(Serial.Dados, 3)
-        Recebido("")
+        ' As the serial library's receive handler does, an error in Recebido does not stop the central.
+        Try
+            Recebido("")
+        Catch ex As Exception
+        End Try
     End Sub
 
     ' Alarm (128) or restore (0) record of a slot, time in BCD.
