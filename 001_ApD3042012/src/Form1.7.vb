@@ -355,17 +355,13 @@ Partial Public Class Form1
         If (log_Ok <> &HFF) And ((log_Ok And 4) = 0) Then
             MsgBox("Este usuário não tem permissão para configurar o aplicativo!", MsgBoxStyle.Critical)
         ElseIf sender Is EmailDeOrigemToolStripMenuItem Then
-            Dim Tela As New Form_Tabela(Data_Email_Origem, Arq_Email_Origem, Titulo)
-            Tela.ShowDialog()
+            Call New Form_Tabela(Data_Email_Origem, Arq_Email_Origem, Titulo).ShowDialog()
         ElseIf sender Is EmailsDeDestinoToolStripMenuItem Then
-            Dim Tela As New Form_Tabela(Data_Email_Destino, Arq_Email_Destino, Titulo)
-            Tela.ShowDialog()
+            Call New Form_Tabela(Data_Email_Destino, Arq_Email_Destino, Titulo).ShowDialog()
         ElseIf sender Is CorpoDoEmailToolStripMenuItem Then
-            Dim Tela As New Form_Tabela(Data_Email_Mensagem, Arq_Email_Mensagem, Titulo)
-            Tela.ShowDialog()
+            Call New Form_Tabela(Data_Email_Mensagem, Arq_Email_Mensagem, Titulo).ShowDialog()
         Else
-            Dim Tela As New Form_Tabela(Data_CFG_Saidas_Reset, Arq_CFG_Saidas_Reset, Titulo)
-            Tela.ShowDialog()
+            Call New Form_Tabela(Data_CFG_Saidas_Reset, Arq_CFG_Saidas_Reset, Titulo).ShowDialog()
         End If
     End Sub
 #End Region
