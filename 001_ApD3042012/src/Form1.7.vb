@@ -23,6 +23,7 @@ Partial Public Class Form1
         P_WR_SAIDAS = 23
         P_SAIDAS_OFF = 24
         P_SAIDAS_ON = 25
+        P_MAX_D161_RD = 26
         P_MAX_D161_WR = 27
         P_LIMPA_CENTRAL = 28
     End Enum
@@ -64,7 +65,7 @@ Partial Public Class Form1
         ' A poll with the outputs each round; a read parked by Recebido is answered with its data.
         For Rodada = 1 To 200
             Select Case Processo_PC
-                Case 12, 13, 16, 17
+                Case 12, 13, 16, 17, Processos.P_MAX_D161_RD
                     Demo_Leitura()
                 Case Else
                     Dim Dados(64) As Byte
@@ -190,6 +191,10 @@ Partial Public Class Form1
                         Demo_saidas(i) = Demo_saidas(i) And Saidas_Tx(i)
                     End If
                 Next
+            Case Processos.P_MAX_D161_WR
+                ' Kept as the central keeps it, across restarts of the program.
+                My.Settings.Demo_Max_D161 = Max_D161
+                My.Settings.Save()
             Case Processos.P_LIMPA_CENTRAL
                 Array.Clear(Demo_D161_disparado, 0, 101)
                 Array.Clear(Demo_D161_desligado, 0, 101)
@@ -231,6 +236,8 @@ Partial Public Class Form1
                     Pagina(i) = Demo_Dis_Set(Reg_Dis_Proc \ 2, (Reg_Dis_Proc Mod 2) * 32 + i)
                 Next
                 Demo_Rx(8, Pagina)
+            Case Processos.P_MAX_D161_RD
+                Demo_Rx(8, My.Settings.Demo_Max_D161 \ 256, My.Settings.Demo_Max_D161 Mod 256)
         End Select
     End Sub
 #End Region

@@ -33,6 +33,7 @@ Public Class Form2
         Next
 
         DataGridView1.DataSource = Dt
+        Form1.TxProc(Form1.Processos.P_MAX_D161_RD)
 
         For Each Col As DataGridViewColumn In DataGridView1.Columns
             Col.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
@@ -116,7 +117,7 @@ Public Class Form2
                         Erro = 1
 
                     Else
-                        If Form1.Comunicacao_D161(End_D161) <> 0 Then
+                        If Form1.Comunicacao_D161(End_D161 * 2 - 1) <> 0 Then
                             If MsgBox("O endereço escolhido está na rede, deseja continuar a operação ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                                 Erro = 1
                             End If

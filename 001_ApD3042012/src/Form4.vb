@@ -471,6 +471,11 @@ Public Class Form4
         Dim cont As Integer
         Dim bytes() As Integer = {1, 2, 4, 8, 16, 32, 64, 128}
 
+        For Each Grade As DataGridView In {DataGridView1, DataGridView2, DataGridView3, DataGridView4, DataGridView5}
+            Grade.EndEdit()
+            Me.BindingContext(Grade.DataSource).EndCurrentEdit()
+        Next
+
         With Form1
             ' Text is copied as the mask shows it, colon included, for example "08:30".
             .Dis_Time(0) = ini1.Text

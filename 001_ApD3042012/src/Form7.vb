@@ -26,7 +26,7 @@ Public Class Form7
 
     Private Sub Form7_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim temp(5) As Boolean
-        Dim s() As String
+        Dim s() As Object
         With Form1
             For Each row As DataRow In Form1.Data_Users.Rows
                 If row("P") = 255 Then
@@ -59,7 +59,7 @@ Public Class Form7
                     End If
 
                 End If
-                s = {.Crypt(CStr(row("N"))), .Crypt(CStr(row("S"))), CStr(temp(0)), CStr(temp(1)), CStr(temp(2)), CStr(temp(3)), CStr(temp(4))}
+                s = {.Crypt(CStr(row("N"))), .Crypt(CStr(row("S"))), temp(0), temp(1), temp(2), temp(3), temp(4)}
                 DataGridView1.Rows.Add(s)
             Next row
         End With
@@ -81,6 +81,8 @@ Public Class Form7
         Dim per As Integer
         Dim res As Boolean = False
         Dim User As String
+        ' Mono raises no CurrentCellDirtyStateChanged: the edit still open is committed here.
+        DataGridView1.EndEdit()
         With Form1
 
             .Data_Users.Rows.Clear()

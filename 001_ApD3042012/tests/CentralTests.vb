@@ -12,6 +12,8 @@ Public Class CentralTests
                                            p.seg1.Checked = True
                                            p.Data_Progr1.Rows(0)("Desabilita") = True
                                            p.Data_Progr1.Rows(2)("Desabilita") = True
+                                           ' The last tick, still held by the grid when Configurar is pressed.
+                                           Clica(p.DataGridView1, 1, 1)
                                            p.ToolStripButton2.PerformClick()
                                        End Sub), Function(p) p.DataGridView1.DataSource IsNot Nothing)
         Depois(Sub() F.ToolStripButton14.PerformClick())
@@ -27,7 +29,7 @@ Public Class CentralTests
                          End Sub, Function(p) p.DataGridView1.DataSource IsNot Nothing)
         Depois(Sub() F.ToolStripButton14.PerformClick())
         Assert.True(Ate(Function() Lido IsNot Nothing, 15000))
-        Assert.Equal("08:00 18:00 TrueFalse 1,3", Lido)
+        Assert.Equal("08:00 18:00 TrueFalse 1,2,3", Lido)
     End Sub
 
     <Fact>
@@ -35,9 +37,12 @@ Public Class CentralTests
         Dim F As Form1 = App()
         Setores_No_D161_1()
         Mensagens.Clear()
+        ' D161 1 is in the network (its question answered No), D161 2 is not.
+        Resposta = DialogResult.No
         Entradas.Enqueue("abc")
         Entradas.Enqueue("401")
-        Entradas.Enqueue("300")
+        Entradas.Enqueue("1")
+        Entradas.Enqueue("2")
         Dim Vivo As Color, Morto As Color
         Quando(Of Form2)(Sub(r)
                              Vivo = r.DataGridView1.Rows(0).Cells(0).Style.BackColor
@@ -45,9 +50,10 @@ Public Class CentralTests
                              Depois(Sub() r.ToolStripButton2.PerformClick())
                          End Sub, Function(r) r.DataGridView1.Rows(0).Cells(5).Style.BackColor = Color.LightGray)
         Depois(Sub() F.ToolStripButton11.PerformClick())
-        Assert.True(Ate(Function() Mensagens.Any(Function(m) m.StartsWith("O endereço 300")), 15000))
-        Assert.Equal({"O endereço deve ser um valor numérico!", "O endereço deve ser um valor entre 1 e 400!",
-                      "O endereço 300 foi adicionado com sucesso, retire o jumper da placa para que entre na rede!"}, Mensagens)
+        Assert.True(Ate(Function() Mensagens.Any(Function(m) m.StartsWith("O endereço 2")), 15000))
+        Resposta = DialogResult.OK
+        Assert.Equal({"O endereço deve ser um valor numérico!", "O endereço deve ser um valor entre 1 e 400!", "O endereço escolhido está na rede, deseja continuar a operação ?",
+                      "O endereço 2 foi adicionado com sucesso, retire o jumper da placa para que entre na rede!"}, Mensagens)
         Assert.Contains(Vivo, {Color.Yellow, Color.Cyan})
         Assert.Equal(Color.LightGray, Morto)
 
@@ -57,6 +63,12 @@ Public Class CentralTests
         Assert.True(Ate(Function() Form2.ToolStripButton3.Text.EndsWith(" 20"), 5000))
         Assert.Equal("Quantidade máxima de D161 alterada para 20", Ultimo_Evento())
         NaTela(Sub() Form2.ToolStripButton1.PerformClick())
+
+        ' As after a restart: Rede D161 reads the maximum back from the central.
+        NaTela(Sub() F.Max_D161 = 0)
+        Depois(Sub() F.ToolStripButton11.PerformClick())
+        Assert.True(Ate(Function() Application.OpenForms.OfType(Of Form2).Any(Function(r) r.ToolStripButton3.Text.EndsWith(" 20")), 5000))
+        NaTela(Sub() Application.OpenForms.OfType(Of Form2).First().ToolStripButton1.PerformClick())
     End Sub
 
     <Fact>

@@ -37,4 +37,33 @@ Public Class LoginTests
         Assert.Equal(255, NaTela(Function() F.log_Ok))
     End Sub
 
+    <Fact>
+    Public Sub Usuarios_mostra_as_permissoes_e_salva_a_ultima_edicao()
+        Dim F As Form1 = App()
+        NaTela(Sub() F.Data_Users.Rows.Add(F.Crypt("operador"), F.Crypt("reset1"), 1))
+        Dim Marcados As String = Nothing
+        Quando(Of Form7)(Sub(u) Depois(Sub()
+                                           Dim g As DataGridView = u.DataGridView1
+                                           Marcados = String.Join(" ", g.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(2).FormattedValue & "," & r.Cells(3).FormattedValue))
+                                           g.CurrentCell = g.Rows(1).Cells(1)
+                                           g.BeginEdit(True)
+                                           g.EditingControl.Text = "nova"
+                                           u.ToolStripButton1.PerformClick()
+                                       End Sub), Function(u) u.Visible)
+        Depois(Sub() F.ToolStripButton17.PerformClick())
+        Try
+            Assert.True(Ate(Function() Marcados IsNot Nothing AndAlso Not Application.OpenForms.OfType(Of Form7).Any(Function(u) u.Visible)))
+            Assert.Equal("True,False False,True", Marcados)
+            Assert.Contains(NaTela(Function() F.Crypt("nova")), IO.File.ReadAllText(NaTela(Function() F.Arq_Users)))
+            Login("operador", "nova")
+            Assert.Equal(1, NaTela(Function() F.log_Ok))
+        Finally
+            Login("administrador", "123456")
+            NaTela(Sub()
+                       F.Data_Users.Rows.RemoveAt(1)
+                       F.Data_Users.WriteXml(F.Arq_Users)
+                   End Sub)
+        End Try
+    End Sub
+
 End Class

@@ -163,6 +163,14 @@ Public Module Programa
         NaTela(Sub() c.GetType().GetMethod(Nome, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {If(Args Is Nothing, GetType(EventArgs), Args.GetType())}, Nothing).Invoke(c, {If(Args, EventArgs.Empty)}))
     End Sub
 
+    ''' <summary>A click of the mouse on a cell of a grid, as a person ticks a box.</summary>
+    Public Sub Clica(ByVal Grade As DataGridView, ByVal Coluna As Integer, ByVal Linha As Integer)
+        Dim Celula As Rectangle = NaTela(Function() Grade.GetCellDisplayRectangle(Coluna, Linha, False))
+        For Each Nome As String In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            Evento(Grade, Nome, New MouseEventArgs(MouseButtons.Left, 1, Celula.X + Celula.Width \ 2, Celula.Y + Celula.Height \ 2, 0))
+        Next
+    End Sub
+
     Public Function Ultimo_Evento() As String
         Return NaTela(Function() CStr(App().Data_Eventos.AsEnumerable().Select(Function(r) r("Evento")).LastOrDefault()))
     End Function

@@ -27,9 +27,9 @@ namespace Ap_D304_Com.Exemplo
                 recebido.Set();
             };
 
-            // 7F FE, message 6 (poll) with a record 170: a DLE (10) and bytes above 127 in the data,
-            // each byte a character of the ANSI code page, as the program's Chr makes them.
-            byte[] bytes = { 0x7F, 0xFE, 0x06, 0xAA, 0x10, 0x45, 0x12, 0x15, 0x12, 0x26, 0x80, 0x03 };
+            // 7F FE, message 6 (poll) with a record 170 at 12:03:10: a DLE (10) before a 03 and bytes
+            // above 127 in the data, each byte a character of the ANSI code page, as the program's Chr makes them.
+            byte[] bytes = { 0x7F, 0xFE, 0x06, 0xAA, 0x10, 0x03, 0x12, 0x15, 0x12, 0x26, 0x80, 0x03 };
             string quadro = "";
             foreach (byte b in bytes) quadro += Microsoft.VisualBasic.Strings.Chr(b);
             Console.WriteLine("Transmite: " + BitConverter.ToString(bytes).Replace("-", " "));

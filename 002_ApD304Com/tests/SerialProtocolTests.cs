@@ -59,7 +59,8 @@ namespace Ap_D304_Com.Tests
             Assert.Equal(cabo.B, programa.ConectaSerial(cabo.B));
             try
             {
-                int[] dados = { 0x7F, 0xFE, 0x06, 0xAA, 0x10, 0x45, 0x12, 0x80, 0xFF, 0x03 };
+                // An alarm record at 12:03:10: the escaped 10 before a data 03 is not the frame's end.
+                int[] dados = { 0x7F, 0xFE, 0x06, 0xAA, 0x10, 0x03, 0x12, 0x80, 0xFF, 0x03 };
                 central.Transmite(Texto(dados));
                 Assert.True(chegou.WaitOne(5000));
                 Assert.Equal(dados, Bytes(recebido));

@@ -66,6 +66,17 @@ Namespace My
                 Me("Email") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")> _
+        Public Property Demo_Max_D161() As Integer
+            Get
+                Return CType(Me("Demo_Max_D161"), Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me("Demo_Max_D161") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

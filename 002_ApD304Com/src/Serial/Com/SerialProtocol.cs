@@ -222,7 +222,7 @@ namespace Serial.Com
             string Str;
             string Stx = Strings.Chr(DLE).ToString() + Strings.Chr(SOH);
             string Etx = Strings.Chr(DLE).ToString() + Strings.Chr(ETX);
-            string Etx_Teste = "";
+            string Etx_Teste = Strings.Chr(DLE).ToString() + Strings.Chr(DLE) + Strings.Chr(ETX);
             string Stx_Teste = "";
 
             nlen = Data_Str.Length;
