@@ -310,9 +310,15 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripComboBox2.SelectedIndexChanged
-        Reset_Modo = ToolStripComboBox2.SelectedIndex
-        My.Settings.Reset_MD = Reset_Modo
-        My.Settings.Save()
+        If ToolStripComboBox2.SelectedIndex = Reset_Modo Then Exit Sub
+        If (log_Ok <> &HFF) And ((log_Ok And 2) = 0) Then
+            MsgBox("Este usuário não tem permissão para configurar a central!", MsgBoxStyle.Critical)
+            ToolStripComboBox2.SelectedIndex = Reset_Modo
+        Else
+            Reset_Modo = ToolStripComboBox2.SelectedIndex
+            My.Settings.Reset_MD = Reset_Modo
+            My.Settings.Save()
+        End If
     End Sub
 
     Private Sub LimpaCentralToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LimpaCentralToolStripMenuItem.Click
@@ -327,8 +333,13 @@ Partial Public Class Form1
 
 #Region "Email"
     Private Sub ToolStripComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripComboBox1.SelectedIndexChanged
-        My.Settings.Email = (ToolStripComboBox1.SelectedIndex = 1)
-        My.Settings.Save()
+        If (ToolStripComboBox1.SelectedIndex = 1) = My.Settings.Email Then Exit Sub
+        If (log_Ok <> &HFF) And ((log_Ok And 4) = 0) Then
+            MsgBox("Este usuário não tem permissão para configurar o aplicativo!", MsgBoxStyle.Critical)
+        Else
+            My.Settings.Email = (ToolStripComboBox1.SelectedIndex = 1)
+            My.Settings.Save()
+        End If
         Ativa_Email()
     End Sub
 

@@ -283,7 +283,7 @@ Partial Class Help1
         Me.Label33.Name = "Label33"
         Me.Label33.Text = "Endereçar D161"
         Me.Label33.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button2.Location = New System.Drawing.Point(20, 260)
+        Me.Button2.Location = New System.Drawing.Point(20, 290)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(90, 28)
         Me.Button2.Text = "Voltar"
@@ -314,18 +314,18 @@ Partial Class Help1
         Me.Label11.AutoSize = True
         Me.Label11.Font = New System.Drawing.Font("Microsoft Sans Serif", 12, System.Drawing.FontStyle.Bold)
         Me.Label11.ForeColor = System.Drawing.Color.Blue
-        Me.Label11.Location = New System.Drawing.Point(40, 130)
+        Me.Label11.Location = New System.Drawing.Point(40, 250)
         Me.Label11.Name = "Label11"
         Me.Label11.Text = "Usuários"
         Me.Label11.Cursor = System.Windows.Forms.Cursors.Hand
         Me.Label12.AutoSize = True
         Me.Label12.Font = New System.Drawing.Font("Microsoft Sans Serif", 12, System.Drawing.FontStyle.Bold)
         Me.Label12.ForeColor = System.Drawing.Color.Blue
-        Me.Label12.Location = New System.Drawing.Point(40, 160)
+        Me.Label12.Location = New System.Drawing.Point(40, 130)
         Me.Label12.Name = "Label12"
         Me.Label12.Text = "Email"
         Me.Label12.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button3.Location = New System.Drawing.Point(20, 200)
+        Me.Button3.Location = New System.Drawing.Point(20, 170)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(90, 28)
         Me.Button3.Text = "Voltar"
@@ -411,7 +411,7 @@ Partial Class Help1
         Me.Label46.ForeColor = System.Drawing.Color.Black
         Me.Label46.Location = New System.Drawing.Point(20, 65)
         Me.Label46.Name = "Label46"
-        Me.Label46.Text = "Cadastra usuários e senhas."
+        Me.Label46.Text = "O botão Usuários, só com acesso total, cadastra usuários e senhas."
         Me.Label47.AutoSize = True
         Me.Label47.Font = New System.Drawing.Font("Microsoft Sans Serif", 10, System.Drawing.FontStyle.Regular)
         Me.Label47.ForeColor = System.Drawing.Color.Black
@@ -429,7 +429,7 @@ Partial Class Help1
         Me.Label49.ForeColor = System.Drawing.Color.Black
         Me.Label49.Location = New System.Drawing.Point(20, 140)
         Me.Label49.Name = "Label49"
-        Me.Label49.Text = "Salvar grava a lista."
+        Me.Label49.Text = "Fechar grava a lista."
         Me.Label36.AutoSize = True
         Me.Label36.Font = New System.Drawing.Font("Microsoft Sans Serif", 10, System.Drawing.FontStyle.Regular)
         Me.Label36.ForeColor = System.Drawing.Color.Black
@@ -801,11 +801,11 @@ Partial Class Help1
         Me.Panel3.Controls.Add(Me.Label22)
         Me.Panel3.Controls.Add(Me.Label23)
         Me.Panel3.Controls.Add(Me.Label33)
+        Me.Panel3.Controls.Add(Me.Label11)
         Me.Panel3.Controls.Add(Me.Button2)
         Me.Panel4.Controls.Add(Me.Label14)
         Me.Panel4.Controls.Add(Me.Label15)
         Me.Panel4.Controls.Add(Me.Label10)
-        Me.Panel4.Controls.Add(Me.Label11)
         Me.Panel4.Controls.Add(Me.Label12)
         Me.Panel4.Controls.Add(Me.Button3)
         Me.Panel5.Controls.Add(Me.Label16)

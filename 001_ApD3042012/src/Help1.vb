@@ -314,11 +314,11 @@ Partial Public Class Help1
         Button6.Click, Button7.Click, Button8.Click, Button9.Click, Button10.Click, Button11.Click, Button12.Click, _
         Button13.Click, Button14.Click, Button15.Click, Button16.Click, Button17.Click
         Select Case CType(sender, Button).Name
-            Case "Button6", "Button8", "Button12" : Ap_Help(4)
+            Case "Button8", "Button12" : Ap_Help(4)
             Case "Button7" : Ap_Help(7)
             Case "Button9", "Button10", "Button11" : Ap_Help(9)
             Case "Button13" : Ap_Help(2)
-            Case "Button14", "Button15", "Button16" : Ap_Help(3)
+            Case "Button6", "Button14", "Button15", "Button16" : Ap_Help(3)
             Case "Button17" : Ap_Help(1)
         End Select
     End Sub

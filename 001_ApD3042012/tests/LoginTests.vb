@@ -9,7 +9,10 @@ Public Class LoginTests
     <Fact>
     Public Sub Login_da_as_permissoes_do_usuario_e_recusa_senha_errada()
         Dim F As Form1 = App()
-        NaTela(Sub() F.Data_Users.Rows.Add(F.Crypt("operador"), F.Crypt("reset1"), 1))
+        NaTela(Sub()
+                   F.Data_Users.Rows.Add(F.Crypt("operador"), F.Crypt("reset1"), 1)
+                   F.ToolStripComboBox1.SelectedIndex = 0
+               End Sub)
         Try
             Mensagens.Clear()
             Login("operador", "errada")
@@ -27,6 +30,18 @@ Public Class LoginTests
             Depois(Sub() F.TodosLigadosToolStripMenuItem.PerformClick())
             Assert.True(Ate(Function() Mensagens.Contains("Este usuário não tem permissão para configurar a central!")))
             Assert.Equal(Registrados, Eventos().Count)
+
+            ' The e-mail switch needs the application permission, the reset mode the central's.
+            Mensagens.Clear()
+            Dim Modo As Integer = NaTela(Function() F.ToolStripComboBox2.SelectedIndex)
+            For Each Escolha As Action In {Sub() F.ToolStripComboBox1.ComboBox.SelectedIndex = 1, Sub() F.ToolStripComboBox2.ComboBox.SelectedIndex = (Modo + 1) Mod 3}
+                Dim Antes As Integer = Mensagens.Count
+                Depois(Escolha)
+                Assert.True(Ate(Function() Mensagens.Count > Antes AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(j) j.GetType().Name = "MessageBoxForm")))
+            Next
+            Assert.Equal({"Este usuário não tem permissão para configurar o aplicativo!", "Este usuário não tem permissão para configurar a central!"}, Mensagens)
+            Assert.Equal({0, Modo}, NaTela(Function() {F.ToolStripComboBox1.SelectedIndex, F.ToolStripComboBox2.SelectedIndex}))
+            Assert.False(NaTela(Function() Global.Ap_D304_2012.My.MySettings.Default.Email))
 
             NaTela(Sub() F.ToolStripButton12.PerformClick())
             Assert.Equal("Reset do aplicativo", Ultimo_Evento())
