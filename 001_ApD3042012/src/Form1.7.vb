@@ -412,6 +412,23 @@ Partial Public Class Form1
     Public Sub Carrega_Pasta(ByVal Origem As String)
         Dim Destino As String = My.Application.Info.DirectoryPath
         If IO.Path.GetFullPath(Origem) <> IO.Path.GetFullPath(Destino) Then
+            ' The chosen project is first read as the program reads it; one that can't be read is refused.
+            Try
+                Dim Paineis_Novos As DataTable = Data_Painel_Bk.Clone()
+                Paineis_Novos.ReadXml(IO.Path.Combine(Origem, "Paineis.xml"))
+                Data_Setores.Clone().ReadXml(IO.Path.Combine(Origem, "Setores.xml"))
+                Data_Saidas.Clone().ReadXml(IO.Path.Combine(Origem, "Saidas.xml"))
+                For Each Painel_Row As DataRow In Paineis_Novos.Rows
+                    If Painel_Row("Objeto") = False AndAlso Painel_Row("Picture") <> "" Then
+                        Using fs As New IO.FileStream(Origem & Painel_Row("Picture"), IO.FileMode.Open)
+                            Image.FromStream(fs).Dispose()
+                        End Using
+                    End If
+                Next
+            Catch ex As Exception
+                MsgBox("O projeto de " & Origem & " não pode ser carregado: " & ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
+            End Try
             For Each Arquivo As String In {"Paineis.xml", "Setores.xml", "Saidas.xml"}
                 IO.File.Copy(IO.Path.Combine(Origem, Arquivo), IO.Path.Combine(Destino, Arquivo), True)
             Next

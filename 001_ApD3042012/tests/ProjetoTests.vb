@@ -30,4 +30,18 @@ Public Class ProjetoTests
         Assert.Equal("Setor 1 Recepção", NaTela(Function() Rotulo("Lb1").Text))
     End Sub
 
+    <Fact>
+    Public Sub Projeto_que_nao_pode_ser_lido_e_recusado_e_o_mapa_fica()
+        Dim F As Form1 = App()
+        Dim Incompleto As String = Copia(Pasta, "Sala de máquinas")
+        IO.File.Delete(IO.Path.Combine(Incompleto, "Saidas.xml"))
+        Dim Setores As String = IO.File.ReadAllText(IO.Path.Combine(Pasta, "Setores.xml"))
+        Mensagens.Clear()
+        Depois(Sub() F.Carrega_Pasta(Incompleto))
+        Assert.True(Ate(Function() Mensagens.Count = 1))
+        Assert.StartsWith("O projeto de " & Incompleto & " não pode ser carregado", Mensagens(0))
+        Assert.Equal(Setores, IO.File.ReadAllText(IO.Path.Combine(Pasta, "Setores.xml")))
+        Assert.Equal("Setor 1 Recepção", NaTela(Function() Rotulo("Lb1").Text))
+    End Sub
+
 End Class
