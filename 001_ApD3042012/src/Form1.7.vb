@@ -252,7 +252,7 @@ Partial Public Class Form1
         Dim Saida As Integer
         Dim Tem As Boolean = False
         For Each Sirene As DataRow In Data_CFG_Sirenes.Rows
-            If IsNumeric(Sirene("Saida")) Then
+            If Val(Sirene("Saida") & "") >= 1 AndAlso Val(Sirene("Saida") & "") <= Data_CFG_Saidas.Rows.Count Then
                 With Data_CFG_Saidas.Rows(CInt(Sirene("Saida")) - 1)
                     Saida = CInt(.Item("D161")) * 2
                     If Saida > 0 Then
@@ -379,7 +379,7 @@ Partial Public Class Form1
         ElseIf sender Is CorpoDoEmailToolStripMenuItem Then
             Call New Form_Tabela(Data_Email_Mensagem, Arq_Email_Mensagem, Titulo).ShowDialog()
         Else
-            Call New Form_Tabela(Data_CFG_Saidas_Reset, Arq_CFG_Saidas_Reset, Titulo).ShowDialog()
+            Call New Form_Tabela(Data_CFG_Saidas_Reset, Arq_CFG_Saidas_Reset, Titulo, True).ShowDialog()
         End If
     End Sub
 #End Region

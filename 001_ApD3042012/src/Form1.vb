@@ -152,7 +152,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' 201 panel slots, indices 0 to 200.
     ''' </summary>
-    Private Paineis(200) As PainelBasico
+    Friend Paineis(200) As PainelBasico
     Private Painel_Sel As Integer
     ''' <summary>
     ''' 202 by 1001 flags. The first bound is one larger than the highest index of Paineis, so a

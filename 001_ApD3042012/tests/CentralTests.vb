@@ -60,8 +60,7 @@ Public Class CentralTests
         Entradas.Enqueue("20")
         Dim Form2 As Form2 = NaTela(Function() Application.OpenForms.OfType(Of Form2).First())
         Depois(Sub() Form2.ToolStripButton3.PerformClick())
-        Assert.True(Ate(Function() Form2.ToolStripButton3.Text.EndsWith(" 20"), 5000))
-        Assert.Equal("Quantidade máxima de D161 alterada para 20", Ultimo_Evento())
+        Assert.True(Ate(Function() Form2.ToolStripButton3.Text.EndsWith(" 20") And Ultimo_Evento() = "Quantidade máxima de D161 alterada para 20", 5000))
         NaTela(Sub() Form2.ToolStripButton1.PerformClick())
 
         ' As after a restart: Rede D161 reads the maximum back from the central.

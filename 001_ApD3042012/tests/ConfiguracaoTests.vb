@@ -20,7 +20,7 @@ Public Class ConfiguracaoTests
                                                                                        t.Rows(1)("D161") = "1" : t.Rows(1)("Entrada") = "1"
                                                                                        t.Rows(0)("D161") = "0"
                                                                                    End Sub)
-        Assert.Same(NaTela(Function() F.Data_CFG_Setores), Tabela)
+        Assert.Equal("1", NaTela(Function() F.Data_CFG_Setores.Rows(1)("D161")))
         Assert.Equal(2, NaTela(Function() F.D161_Eventos(1)))
         Dim Salvo As New DataTable("CfgSet")
         Salvo.Columns.Add("Setor") : Salvo.Columns.Add("D161") : Salvo.Columns.Add("Entrada") : Salvo.Columns.Add("Nome")
@@ -28,6 +28,56 @@ Public Class ConfiguracaoTests
         Assert.Equal("1", Salvo.Rows(1)("D161"))
         Assert.True(Ate(Function() F.Setores_D161(1) = 1 And F.Comunicacao_D161(1) > 0))
         Assert.True(Ate(Function() Rotulo("Lb2").BackColor = Color.Blue))
+    End Sub
+
+    <Fact>
+    Public Sub Setores_no_mapa_recusa_o_que_o_programa_nao_le_e_Cancelar_nao_muda_nada()
+        Dim F As Form1 = App()
+        Dim Arquivo As String = IO.File.ReadAllText(NaTela(Function() F.Arq_CFG_Setores))
+        Dim Vivos As String = NaTela(Function() String.Join(",", F.Data_CFG_Setores.AsEnumerable().Select(Function(r) r("D161"))))
+        Dim Erros_Antes As Integer = Erros.Count
+        Mensagens.Clear()
+        Quando(Of Form3)(Sub(s) Depois(Sub()
+                                           Dim t As DataTable = CType(s.DataGridView1.DataSource, DataTable)
+                                           t.Rows(0)("D161") = "x"
+                                           s.ToolStripButton1.PerformClick()
+                                           t.Rows(0)("D161") = "1"
+                                           t.Rows(4)("D161") = "1"
+                                           s.ToolStripButton1.PerformClick()
+                                           s.ToolStripButton2.PerformClick()
+                                       End Sub))
+        Depois(Sub() F.SetoresNoMapaToolStripMenuItem.PerformClick())
+        Assert.True(Ate(Function() Mensagens.Count = 2 AndAlso Not Application.OpenForms.OfType(Of Form3).Any(Function(x) x.Visible)))
+        Espera(500)
+        Assert.Equal({"D161 deve ser um número entre 0 e 400!", "O setor 5 não está no mapa!"}, Mensagens)
+        Assert.Equal(Arquivo, IO.File.ReadAllText(NaTela(Function() F.Arq_CFG_Setores)))
+        Assert.Equal(Vivos, NaTela(Function() String.Join(",", F.Data_CFG_Setores.AsEnumerable().Select(Function(r) r("D161")))))
+        Assert.Equal(Erros_Antes, Erros.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Sirene_sem_saida_nao_soa_e_linha_vazia_nao_e_salva()
+        Dim F As Form1 = App()
+        Edita(Of Form10)(Function(x) x.ConfiguraSirenesToolStripMenuItem, Sub(t)
+                                                                            t.Rows(0)("Saida") = "0"
+                                                                            t.Rows.Add()
+                                                                        End Sub)
+        Try
+            Assert.Equal(100, Text.RegularExpressions.Regex.Matches(IO.File.ReadAllText(NaTela(Function() F.Arq_CFG_Sirenes)), "<CfgSir[ >]").Count)
+            Setores_No_D161_1()
+            Dim Erros_Antes As Integer = Erros.Count
+            NaTela(Sub() F.Tool_Demo1.PerformClick())
+            Assert.True(Ate(Function() F.Setores_D161(1) = 2 Or F.Setores_D161(2) = 2))
+            ' The red phase of the blinking is where a new trigger sounds the sirens.
+            Dim Setor As Integer = NaTela(Function() If(F.Setores_D161(1) = 2, 1, 2))
+            Assert.True(Ate(Function() Rotulo("Lb" & Setor).BackColor = Color.Red))
+            Espera(300)
+            Assert.Equal(Erros_Antes, Erros.Count)
+            Assert.False(NaTela(Function() F.Sirene_on))
+        Finally
+            NaTela(Sub() F.Data_CFG_Sirenes.Rows(0)("Saida") = "")
+            NaTela(Sub() F.ToolStripButton12.PerformClick())
+        End Try
     End Sub
 
     <Fact>
