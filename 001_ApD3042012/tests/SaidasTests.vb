@@ -89,6 +89,8 @@ Public Class SaidasTests
     Public Sub Clique_na_saida_do_mapa_liga_e_desliga_a_saida()
         Dim F As Form1 = App()
         Saida_1_No_D161_2(F)
+        ' A click while the central is busy with another process is not sent.
+        Assert.True(Ate(Function() F.Processo_PC = 0))
         Dim Sirene As Label = Rotulo("Sd1")
         Dim Clique As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
         Evento(Sirene, "OnMouseDown", Clique)
