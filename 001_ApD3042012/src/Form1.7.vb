@@ -245,7 +245,7 @@ Partial Public Class Form1
 #Region "Sirenes e saídas"
     ''' <summary>
     ''' Bits of the central's outputs that Data_CFG_Sirenes names (outputs of the map, as in
-    ''' Saida_Sel), or Nothing when no siren is configured.
+    ''' Saida_Sel; a number that names no output is left out), or Nothing when no siren is configured.
     ''' </summary>
     Private Function Sirenes() As Byte()
         Dim Mascara(64) As Byte
