@@ -252,8 +252,9 @@ Partial Public Class Form1
         Dim Saida As Integer
         Dim Tem As Boolean = False
         For Each Sirene As DataRow In Data_CFG_Sirenes.Rows
-            If Val(Sirene("Saida") & "") >= 1 AndAlso Val(Sirene("Saida") & "") <= Data_CFG_Saidas.Rows.Count Then
-                With Data_CFG_Saidas.Rows(CInt(Sirene("Saida")) - 1)
+            Dim Numero As Double = Val(Sirene("Saida") & "")
+            If Numero >= 1 AndAlso Numero <= Data_CFG_Saidas.Rows.Count Then
+                With Data_CFG_Saidas.Rows(CInt(Numero) - 1)
                     Saida = CInt(.Item("D161")) * 2
                     If Saida > 0 Then
                         If .Item("Saida") = "1" Then Saida -= 1
@@ -413,8 +414,8 @@ Partial Public Class Form1
         Dim Destino As String = My.Application.Info.DirectoryPath
         If IO.Path.GetFullPath(Origem) <> IO.Path.GetFullPath(Destino) Then
             ' The chosen project is first read as the program reads it; one that can't be read is refused.
+            Dim Paineis_Novos As DataTable = Data_Painel_Bk.Clone()
             Try
-                Dim Paineis_Novos As DataTable = Data_Painel_Bk.Clone()
                 Paineis_Novos.ReadXml(IO.Path.Combine(Origem, "Paineis.xml"))
                 Data_Setores.Clone().ReadXml(IO.Path.Combine(Origem, "Setores.xml"))
                 Data_Saidas.Clone().ReadXml(IO.Path.Combine(Origem, "Saidas.xml"))
@@ -432,9 +433,7 @@ Partial Public Class Form1
             For Each Arquivo As String In {"Paineis.xml", "Setores.xml", "Saidas.xml"}
                 IO.File.Copy(IO.Path.Combine(Origem, Arquivo), IO.Path.Combine(Destino, Arquivo), True)
             Next
-            Data_Painel_Bk.Clear()
-            Data_Painel_Bk.ReadXml(Arq_Painel_Bk)
-            For Each Painel_Row As DataRow In Data_Painel_Bk.Rows
+            For Each Painel_Row As DataRow In Paineis_Novos.Rows
                 If Painel_Row("Objeto") = False AndAlso Painel_Row("Picture") <> "" Then
                     IO.File.Copy(Origem & Painel_Row("Picture"), Destino & Painel_Row("Picture"), True)
                 End If

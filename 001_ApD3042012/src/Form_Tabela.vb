@@ -33,8 +33,9 @@ Public Class Form_Tabela
         Dim Linhas As DataTable = Copia.Clone()
         For Each Linha As DataRow In Copia.Select()
             If Linha.ItemArray.All(Function(v) Trim(v & "") = "") Then Continue For
-            If Recusa(Linha) <> "" Then
-                MsgBox(Recusa(Linha), MsgBoxStyle.Critical)
+            Dim Motivo As String = Recusa(Linha)
+            If Motivo <> "" Then
+                MsgBox(Motivo, MsgBoxStyle.Critical)
                 Return False
             End If
             Linhas.ImportRow(Linha)
