@@ -65,15 +65,25 @@ Public Class ConfiguracaoTests
         Try
             Assert.Equal(100, Text.RegularExpressions.Regex.Matches(IO.File.ReadAllText(NaTela(Function() F.Arq_CFG_Sirenes)), "<CfgSir[ >]").Count)
             Setores_No_D161_1()
+            ' Map output 1 on D161 2, output 1 (bit 4 of Saidas_Rx(0)), with every output of the central off.
+            NaTela(Sub()
+                       F.Data_CFG_Saidas.Rows(0)("D161") = "2" : F.Data_CFG_Saidas.Rows(0)("Saida") = "1"
+                   End Sub)
+            Assert.True(Ate(Function()
+                                If F.Saidas_Rx.Take(64).All(Function(b) b = 0) Then Return True
+                                If F.Processo_PC = 0 Then F.ToolStripMenuItem6.PerformClick()
+                                Return False
+                            End Function))
             Dim Erros_Antes As Integer = Erros.Count
             NaTela(Sub() F.Tool_Demo1.PerformClick())
             Assert.True(Ate(Function() F.Setores_D161(1) = 2 Or F.Setores_D161(2) = 2))
             ' The red phase of the blinking is where a new trigger sounds the sirens.
             Dim Setor As Integer = NaTela(Function() If(F.Setores_D161(1) = 2, 1, 2))
             Assert.True(Ate(Function() Rotulo("Lb" & Setor).BackColor = Color.Red))
-            Espera(300)
+            Assert.True(Ate(Function() F.Processo_PC = 0))
+            Espera(1000)
             Assert.Equal(Erros_Antes, Erros.Count)
-            Assert.False(NaTela(Function() F.Sirene_on))
+            Assert.False(NaTela(Function() (F.Saidas_Rx(0) And 4) <> 0))
         Finally
             NaTela(Sub() F.Data_CFG_Sirenes.Rows(0)("Saida") = "")
             NaTela(Sub() F.ToolStripButton12.PerformClick())

@@ -59,12 +59,15 @@ namespace Ap_D304_Com.Tests
             Assert.Equal(cabo.B, programa.ConectaSerial(cabo.B));
             try
             {
-                // An alarm record at 12:03:10: the escaped 10 before a data 03 is not the frame's end.
-                int[] dados = { 0x7F, 0xFE, 0x06, 0xAA, 0x10, 0x03, 0x12, 0x80, 0xFF, 0x03 };
-                central.Transmite(Texto(dados));
-                Assert.True(chegou.WaitOne(5000));
-                Assert.Equal(dados, Bytes(recebido));
-                Assert.Equal(dados, programa.Dados.Take(dados.Length).ToArray());
+                // An alarm record at 12:03:10, and one at 03:10:10: an even run of 10s before a data 03 is escaped data, not the frame's end.
+                foreach (int[] dados in new[] { new[] { 0x7F, 0xFE, 0x06, 0xAA, 0x10, 0x03, 0x12, 0x80, 0xFF, 0x03 }, new[] { 0x7F, 0xFE, 0x08, 0x10, 0x10, 0x03, 0x03 } })
+                {
+                    chegou.Reset();
+                    central.Transmite(Texto(dados));
+                    Assert.True(chegou.WaitOne(5000));
+                    Assert.Equal(dados, Bytes(recebido));
+                    Assert.Equal(dados, programa.Dados.Take(dados.Length).ToArray());
+                }
             }
             finally
             {

@@ -217,7 +217,7 @@ namespace Serial.Com
 
         public string RxProt_CHG(string Data_Str)
         {
-            int x, y, nlen;
+            int x, y, k, nlen;
             bool er = false;
             string Str;
             string Stx = Strings.Chr(DLE).ToString() + Strings.Chr(SOH);
@@ -276,8 +276,9 @@ namespace Serial.Com
                 }
 
                 Str = Data_Str.Substring(y - 2, 3);
+                for (k = y - 3; k >= 0 && Data_Str[k] == (char)DLE; k--) { }
 
-                if (string.Compare(Str, Etx_Teste) == 0 & Data_Str.Substring(y - 3, 1) != Strings.Chr(DLE).ToString())
+                if (string.Compare(Str, Etx_Teste) == 0 & (y - 3 - k) % 2 == 0)
                 {
                     j = y + 1;
                 }
