@@ -65,10 +65,8 @@ Public Class ConfiguracaoTests
         Try
             Assert.Equal(100, Text.RegularExpressions.Regex.Matches(IO.File.ReadAllText(NaTela(Function() F.Arq_CFG_Sirenes)), "<CfgSir[ >]").Count)
             Setores_No_D161_1()
-            ' Map output 1 on D161 2, output 1 (bit 4 of Saidas_Rx(0)), with every output of the central off.
-            NaTela(Sub()
-                       F.Data_CFG_Saidas.Rows(0)("D161") = "2" : F.Data_CFG_Saidas.Rows(0)("Saida") = "1"
-                   End Sub)
+            ' Map output 1 on D161 2, with every output of the central off.
+            Saida_1_No_D161_2(F)
             Assert.True(Ate(Function()
                                 If F.Saidas_Rx.Take(64).All(Function(b) b = 0) Then Return True
                                 If F.Processo_PC = 0 Then F.ToolStripMenuItem6.PerformClick()
@@ -83,7 +81,7 @@ Public Class ConfiguracaoTests
             Assert.True(Ate(Function() F.Processo_PC = 0))
             Espera(1000)
             Assert.Equal(Erros_Antes, Erros.Count)
-            Assert.False(NaTela(Function() (F.Saidas_Rx(0) And 4) <> 0))
+            Assert.False(NaTela(Function() Saida_1_Ligada(F)))
         Finally
             NaTela(Sub() F.Data_CFG_Sirenes.Rows(0)("Saida") = "")
             NaTela(Sub() F.ToolStripButton12.PerformClick())

@@ -192,6 +192,18 @@ Public Module Programa
         Assert.True(Ate(Function() App().Processo_PC = 0 And App().Setores_D161(1) = 1 And App().Setores_D161(2) = 1))
     End Sub
 
+    ' Map output 1 ("Sirene") on D161 2, output 1: the central's output 3, bit 4 of Saidas_Rx(0).
+    Public Function Saida_1_Ligada(ByVal F As Form1) As Boolean
+        Return (F.Saidas_Rx(0) And 4) <> 0
+    End Function
+
+    Public Sub Saida_1_No_D161_2(ByVal F As Form1)
+        NaTela(Sub()
+                   F.Data_CFG_Saidas.Rows(0)("D161") = "2"
+                   F.Data_CFG_Saidas.Rows(0)("Saida") = "1"
+               End Sub)
+    End Sub
+
     ''' <summary>A label of the map by its tag ("Lb1" sector 1, "Sd1" output 1).</summary>
     Public Function Rotulo(ByVal Tag As String) As Label
         Return NaTela(Function() App().Controls.OfType(Of Panel).First(Function(p) p.Visible).Controls.OfType(Of PictureBox).First().Controls.OfType(Of Label).First(Function(l) CStr(l.Tag) = Tag))

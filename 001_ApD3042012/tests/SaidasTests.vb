@@ -1,17 +1,5 @@
 Public Class SaidasTests
 
-    ' Map output 1 ("Sirene") on D161 2, output 1: the central's output 3, bit 4 of Saidas_Rx(0).
-    Private Function Saida_1_Ligada(ByVal F As Form1) As Boolean
-        Return (F.Saidas_Rx(0) And 4) <> 0
-    End Function
-
-    Private Sub Saida_1_No_D161_2(ByVal F As Form1)
-        NaTela(Sub()
-                   F.Data_CFG_Saidas.Rows(0)("D161") = "2"
-                   F.Data_CFG_Saidas.Rows(0)("Saida") = "1"
-               End Sub)
-    End Sub
-
     <Fact>
     Public Sub Sirene_toca_num_disparo_e_silencia_ate_um_novo_disparo()
         Dim F As Form1 = App()
