@@ -309,7 +309,7 @@ namespace Serial.Com
                 if (x > 0)
                 {
                     Str = Str.Remove(x, 1);
-                    j = x + 2;
+                    j = x + 1;
                 }
                 else
                 {
