@@ -189,6 +189,9 @@ Partial Public Class Form1
 
         Try
             Data_Painel_Bk.ReadXml(Arq_Painel_Bk)
+        Catch ex As Exception
+        End Try
+        Try
             Data_Setores.ReadXml(Arq_Setores)
         Catch ex As Exception
         End Try
@@ -205,7 +208,7 @@ Partial Public Class Form1
                 For i = 1 To 1000
                     Dim NewRow As DataRow = Data_CFG_Setores.NewRow
                     NewRow("Setor") = CStr(i)
-                    NewRow("Nome") = Data_Setores.Rows(i - 1).Item("Nome")
+                    NewRow("Nome") = If(i <= Data_Setores.Rows.Count, Data_Setores.Rows(i - 1).Item("Nome"), "")
                     NewRow("D161") = "0"
                     NewRow("Entrada") = "0"
                     .Rows.Add(NewRow)

@@ -55,8 +55,11 @@ Partial Public Class Form1
                         With Paineis(Painel_Sel)
                             .Picture.Dock = DockStyle.None
                             fs = New System.IO.FileStream(Figura, IO.FileMode.Open) 'abre arquivo como imagem
-                            .Picture.Image = Image.FromStream(fs)          'carrega imagem
-                            fs.Close()                                      'fecha arquivo
+                            Try
+                                .Picture.Image = Image.FromStream(fs)      'carrega imagem
+                            Finally
+                                fs.Close()                                  'fecha arquivo
+                            End Try
                             .PictureFile = Figura                         'indica nome do arquivo da figura salva no controle
                             .Picture.SizeMode = PictureBoxSizeMode.AutoSize
                             ' This centres the picture. For example, a panel 800 wide with a
@@ -102,14 +105,14 @@ Partial Public Class Form1
         ' Zone positions are reset before zones are placed, so zones left over from an earlier
         ' load do not stay marked.
         For i = 0 To 200
-            For N_Saida = 0 To 999
+            For N_Saida = 0 To 1000
                 Posicao_Setores(i, N_Saida) = False
             Next
         Next
         With Data_Setores
-            ' This reads exactly rows 0 to 999, so the table must hold at least 1000 zone rows. A
-            ' Painel_N of 0 means the zone is not drawn.
-            For i = 0 To 999
+            ' This reads rows 0 to 999, or as many as the table holds. A Painel_N of 0 means the
+            ' zone is not drawn.
+            For i = 0 To Math.Min(999, .Rows.Count - 1)
                 Painel_Sel = .Rows(i).Item("Painel_N")
                 If Painel_Sel <> 0 Then
                     ' Zone numbers are 1-based here, so row i is zone i+1.

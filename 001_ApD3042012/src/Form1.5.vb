@@ -452,8 +452,8 @@ Partial Public Class Form1
             DR.Item("Evento") = Reg.Evento
             DR.Item("Grau") = Reg.Grau
             DR.Item("Operador") = Log_User
-            X = Date.Parse(Reg.Data & " " & Reg.Hora)
-            DR.Item("Id") = Date.Parse(Reg.Data & " " & Reg.Hora)
+            X = Date.ParseExact(Reg.Data & " " & Reg.Hora, "dd/MM/yy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+            DR.Item("Id") = X
             Data_Eventos.Rows.Add(DR)
             B_Registra = 50
         Catch ex As Exception
@@ -470,7 +470,7 @@ Partial Public Class Form1
             DR.Item("Evento") = Reg
             DR.Item("Grau") = "CM"
             DR.Item("Operador") = Log_User
-            DR.Item("Id") = Date.Parse(DR.Item("Data") + " " + DR.Item("Hora"))
+            DR.Item("Id") = Date.ParseExact(DR.Item("Data") + " " + DR.Item("Hora"), "dd/MM/yy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
             Data_Eventos.Rows.Add(DR)
             B_Registra = 50                                 'Intervalo de atualizações do banco de dados
         Catch ex As Exception
@@ -490,9 +490,8 @@ Partial Public Class Form1
         Dim H_t, M_t As Byte
         Check_Time = "00:00"
 
-        H_t = Hex(HH)
-        M_t = Hex(MM)
-        If H_t < 24 And M_t < 60 Then
+        ' A byte that is not BCD, as an erased memory's FF, reads as 00:00.
+        If Byte.TryParse(Hex(HH), H_t) And Byte.TryParse(Hex(MM), M_t) AndAlso H_t < 24 And M_t < 60 Then
             Check_Time = Format(H_t, "00") & ":" & Format(M_t, "00")
         End If
     End Function

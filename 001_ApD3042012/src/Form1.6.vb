@@ -88,8 +88,6 @@ Partial Public Class Form1
                     If TypeOf ctrl Is Label Then
                         If ctrl.Tag = "Lb" & cont Then
                             Lb = ctrl
-                        ElseIf ctrl.Tag = "Sd" & cont Then
-                            Lb = Nothing
                         End If
                     End If
 
@@ -140,6 +138,9 @@ Partial Public Class Form1
                         End If
                     End If
                 Next
+                ' A sector with no label on panel 1, as in a project loaded without it, keeps its
+                ' lines and sirens on a label that is not shown.
+                If Lb Is Nothing Then Lb = New Label
 
                 ' The display state is chosen by priority: lost communication (0) overrides a
                 ' trigger (2), which overrides the state reported in Setores_D161. For example, a

@@ -27,9 +27,12 @@ Public Class Form7
     Private Sub Form7_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim temp(5) As Boolean
         Dim s() As Object
+        ' Closed with its window's button, the screen opens again with the users as they are saved.
+        DataGridView1.Rows.Clear()
         With Form1
             For Each row As DataRow In Form1.Data_Users.Rows
                 If row("P") = 255 Then
+                    ReDim temp(5)
                     temp(0) = True
                 Else
                     temp(0) = False
@@ -81,6 +84,8 @@ Public Class Form7
         Dim per As Integer
         Dim res As Boolean = False
         Dim User As String
+        ' The users as they were, kept again when a row is refused.
+        Dim Copia As DataTable = Form1.Data_Users.Copy()
         ' Mono raises no CurrentCellDirtyStateChanged: the edit still open is committed here.
         DataGridView1.EndEdit()
         With Form1
@@ -118,6 +123,7 @@ Public Class Form7
             .Data_Users.WriteXml(.Arq_Users)
         End With
 Sai:
+        If res = False Then Form1.Data_Users.Rows.Clear() : Form1.Data_Users.Merge(Copia)
         Return res
     End Function
 

@@ -30,6 +30,17 @@ Public Class CentralTests
         Depois(Sub() F.ToolStripButton14.PerformClick())
         Assert.True(Ate(Function() Lido IsNot Nothing, 15000))
         Assert.Equal("08:00 18:00 TrueFalse 1,2,3", Lido)
+
+        ' A time the central holds erased (FF, not BCD) reads as 00:00.
+        NaTela(Sub() CType(GetType(Form1).GetField("Demo_D161_Horario", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), String())(0) = "FF:FF")
+        Lido = Nothing
+        Quando(Of Form4)(Sub(p)
+                             Lido = p.ini1.Text & " " & p.fim1.Text
+                             p.ToolStripButton1.PerformClick()
+                         End Sub, Function(p) p.DataGridView1.DataSource IsNot Nothing)
+        Depois(Sub() F.ToolStripButton14.PerformClick())
+        Assert.True(Ate(Function() Lido IsNot Nothing, 15000))
+        Assert.Equal("00:00 18:00", Lido)
     End Sub
 
     <Fact>

@@ -16,6 +16,17 @@ Public Class DemoTests
         NaTela(Sub() F.ToolStripButton12.PerformClick())
         Assert.True(Ate(Function() F.Setores_D161(Setor) = 1))
         Assert.Equal(Nome & " restabelecido", Ultimo_Evento())
+
+        ' On a machine of another culture the trigger is logged with its own date.
+        NaTela(Sub()
+                   Dim Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                   F.Tool_Demo1.PerformClick()
+                   Threading.Thread.CurrentThread.CurrentCulture = Cultura
+               End Sub)
+        Assert.EndsWith(" disparado", Ultimo_Evento())
+        Assert.Equal(Date.Today, NaTela(Function() CDate(F.Data_Eventos.Rows(F.Data_Eventos.Rows.Count - 1)("Id")).Date))
+        NaTela(Sub() F.ToolStripButton12.PerformClick())
     End Sub
 
     <Fact>

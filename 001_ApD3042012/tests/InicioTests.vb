@@ -15,4 +15,23 @@ Public Class InicioTests
         Assert.Equal("administrador", NaTela(Function() F.ToolStripStatusLog.Text))
     End Sub
 
+    <Fact>
+    Public Sub Inicio_sem_setores_no_projeto_abre_o_mapa_sem_setores()
+        Dim Setores As String = IO.Path.Combine(Pasta, "Setores.xml")
+        Dim Config As String = IO.Path.Combine(Pasta, "Data_CFG_Setores.xml")
+        NaTela(Sub() App().Close())
+        IO.File.Move(Setores, Setores & ".bak")
+        IO.File.Delete(Config)
+        Try
+            Dim F As Form1 = App()
+            Assert.Equal(1000, NaTela(Function() F.Data_CFG_Setores.Rows.Count))
+            Assert.Equal("Sirene", NaTela(Function() Rotulo("Sd1").Text))
+        Finally
+            IO.File.Move(Setores & ".bak", Setores)
+            NaTela(Sub() App().Close())
+            IO.File.Delete(Config)
+        End Try
+        Assert.Equal("Setor 1 Recepção", NaTela(Function() Rotulo("Lb1").Text))
+    End Sub
+
 End Class

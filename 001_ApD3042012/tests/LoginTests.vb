@@ -72,6 +72,27 @@ Public Class LoginTests
             Assert.Contains(NaTela(Function() F.Crypt("nova")), IO.File.ReadAllText(NaTela(Function() F.Arq_Users)))
             Login("operador", "nova")
             Assert.Equal(1, NaTela(Function() F.log_Ok))
+            Login("administrador", "123456")
+
+            ' A user without a name is refused, and closing the window keeps the users as they were.
+            Mensagens.Clear()
+            Quando(Of Form7)(Sub(u) Depois(Sub()
+                                               u.DataGridView1.Rows(1).Cells(0).Value = ""
+                                               u.ToolStripButton1.PerformClick()
+                                               u.Close()
+                                           End Sub), Function(u) u.Visible)
+            Depois(Sub() F.ToolStripButton17.PerformClick())
+            Assert.True(Ate(Function() Mensagens.Count > 0 AndAlso Not Application.OpenForms.OfType(Of Form7).Any(Function(u) u.Visible)))
+            Assert.Equal({"É necessário conter um nome valido para o usuário !"}, Mensagens)
+            Assert.Equal({"administrador", "operador"}, NaTela(Function() F.Data_Users.Rows.Cast(Of DataRow).Select(Function(r) F.Crypt(CStr(r("N")))).ToArray()))
+            Dim Lista As String = Nothing
+            Quando(Of Form7)(Sub(u)
+                                 Lista = String.Join(" ", u.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value))
+                                 u.Close()
+                             End Sub, Function(u) u.Visible)
+            Depois(Sub() F.ToolStripButton17.PerformClick())
+            Assert.True(Ate(Function() Lista IsNot Nothing AndAlso Not Application.OpenForms.OfType(Of Form7).Any(Function(u) u.Visible)))
+            Assert.Equal("administrador operador", Lista)
         Finally
             Login("administrador", "123456")
             NaTela(Sub()

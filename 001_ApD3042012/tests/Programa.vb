@@ -25,7 +25,11 @@ Public Module Programa
                                    Dim Vigia As New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
                                    AddHandler Vigia.Tick, AddressOf Vigia_Tick
                                    Pronto.Set()
-                                   Application.Run()
+                                   Try
+                                       Application.Run()
+                                   Catch ex As Exception
+                                       Erros.Add(ex.ToString())
+                                   End Try
                                End Sub)
         Hilo.SetApartmentState(ApartmentState.STA)
         Hilo.IsBackground = True
@@ -37,12 +41,18 @@ Public Module Programa
     ''' <summary>Runs on the UI thread and returns what the function gives.</summary>
     Public Function NaTela(Of T)(ByVal f As Func(Of T)) As T
         Inicia()
-        Return CType(Contexto.Invoke(f), T)
+        If Not Contexto.InvokeRequired Then Return f()
+        ' An exception that ends the program's message loop fails the test instead of hanging it.
+        Dim Chamada As IAsyncResult = Contexto.BeginInvoke(f)
+        If Not Chamada.AsyncWaitHandle.WaitOne(60000) Then Throw New TimeoutException("Erros: " & String.Join(vbLf, Erros))
+        Return CType(Contexto.EndInvoke(Chamada), T)
     End Function
 
     Public Sub NaTela(ByVal a As Action)
-        Inicia()
-        Contexto.Invoke(a)
+        NaTela(Function()
+                   a()
+                   Return True
+               End Function)
     End Sub
 
     ''' <summary>

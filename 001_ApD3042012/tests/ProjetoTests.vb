@@ -17,10 +17,19 @@ Public Class ProjetoTests
     Public Sub Carrega_projeto_troca_o_mapa_e_o_novo_fica_apos_reiniciar()
         Dim F As Form1 = App()
         Dim Original As String = Copia(Pasta)
+        ' Sector 4, on a D161, is not drawn in the new project: the map goes on without it.
+        Dim Novo As String = Copia(Pasta, "Sala de máquinas")
+        Dim Setores As String = IO.File.ReadAllText(IO.Path.Combine(Novo, "Setores.xml"))
+        Dim Cozinha As Integer = Setores.IndexOf("<Painel_N>1", Setores.IndexOf("<Id>4</Id>"))
+        IO.File.WriteAllText(IO.Path.Combine(Novo, "Setores.xml"), Setores.Remove(Cozinha, 11).Insert(Cozinha, "<Painel_N>0"))
+        NaTela(Sub() F.Data_CFG_Setores.Rows(3)("D161") = "1")
+        Dim Erros_Antes As Integer = Erros.Count
         Try
-            NaTela(Sub() F.Carrega_Pasta(Copia(Pasta, "Sala de máquinas")))
+            NaTela(Sub() F.Carrega_Pasta(Novo))
             Assert.Equal("Sala de máquinas", NaTela(Function() Rotulo("Lb1").Text))
             Assert.Equal(1, NaTela(Function() F.Controls.OfType(Of Panel).Count()))
+            Espera(1000)
+            Assert.Equal(Erros_Antes, Erros.Count)
 
             NaTela(Sub() F.Close())
             Assert.Equal("Sala de máquinas", NaTela(Function() Rotulo("Lb1").Text))
