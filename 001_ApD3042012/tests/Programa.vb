@@ -25,11 +25,7 @@ Public Module Programa
                                    Dim Vigia As New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
                                    AddHandler Vigia.Tick, AddressOf Vigia_Tick
                                    Pronto.Set()
-                                   Try
-                                       Application.Run()
-                                   Catch ex As Exception
-                                       Erros.Add(ex.ToString())
-                                   End Try
+                                   Application.Run()
                                End Sub)
         Hilo.SetApartmentState(ApartmentState.STA)
         Hilo.IsBackground = True
