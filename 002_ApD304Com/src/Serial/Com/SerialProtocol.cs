@@ -31,8 +31,6 @@ namespace Serial.Com
         public const byte ACK = 0x6;
         public const byte NAC = 0x15;
 
-        private ISerialProtocol.RecebidoEventHandler RecebidoEvent;
-
         // Mono raises no DataReceived: there this timer hands what arrives to the same handler.
         private System.Threading.Timer _Leitura;
 
@@ -53,32 +51,19 @@ namespace Serial.Com
             [MethodImpl(MethodImplOptions.Synchronized)]
             set
             {
-                SerialDataReceivedEventHandler serialDataReceivedEventHandler = SerialPort_DataReceived;
                 if (_SerialPort != null)
                 {
-                    _SerialPort.DataReceived -= serialDataReceivedEventHandler;
+                    _SerialPort.DataReceived -= SerialPort_DataReceived;
                 }
                 _SerialPort = value;
                 if (_SerialPort != null)
                 {
-                    _SerialPort.DataReceived += serialDataReceivedEventHandler;
+                    _SerialPort.DataReceived += SerialPort_DataReceived;
                 }
             }
         }
 
-        public event ISerialProtocol.RecebidoEventHandler Recebido
-        {
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            add
-            {
-                RecebidoEvent = (ISerialProtocol.RecebidoEventHandler)Delegate.Combine(RecebidoEvent, value);
-            }
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            remove
-            {
-                RecebidoEvent = (ISerialProtocol.RecebidoEventHandler)Delegate.Remove(RecebidoEvent, value);
-            }
-        }
+        public event ISerialProtocol.RecebidoEventHandler Recebido;
 
         //-------------------------------------------------------------------------------
         public string Portas(int a)
@@ -114,16 +99,15 @@ namespace Serial.Com
 
             try
             {
-                SerialPort port = SerialPort;
-                port.PortName = Porta;
-                port.BaudRate = 9600;
-                port.Parity = Parity.None;
-                port.DataBits = 8;
-                port.StopBits = StopBits.One;
-                port.RtsEnable = true;
-                port.DtrEnable = true;
-                port.Encoding = System.Text.Encoding.Default;
-                port.Handshake = Handshake.None;
+                SerialPort.PortName = Porta;
+                SerialPort.BaudRate = 9600;
+                SerialPort.Parity = Parity.None;
+                SerialPort.DataBits = 8;
+                SerialPort.StopBits = StopBits.One;
+                SerialPort.RtsEnable = true;
+                SerialPort.DtrEnable = true;
+                SerialPort.Encoding = System.Text.Encoding.Default;
+                SerialPort.Handshake = Handshake.None;
                 SerialPort.Open();
                 if (Type.GetType("Mono.Runtime") != null && _Leitura == null)
                 {
@@ -188,11 +172,7 @@ namespace Serial.Com
 
                 if (Str_Ok != "")
                 {
-                    ISerialProtocol.RecebidoEventHandler handler = RecebidoEvent;
-                    if (handler != null)
-                    {
-                        handler(Str_Ok);
-                    }
+                    Recebido?.Invoke(Str_Ok);
                 }
             }
             catch (Exception)
@@ -320,7 +300,7 @@ namespace Serial.Com
             nlen = Str.Length;
             for (j = 0; j <= nlen - 1; j++)
             {
-                Dados[j] = checked((byte)Strings.Asc(Str.Substring(j, 1)));
+                Dados[j] = Strings.Asc(Str.Substring(j, 1));
             }
 
             Str = Str.Substring(0, nlen - 2);
