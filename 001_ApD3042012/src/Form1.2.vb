@@ -59,8 +59,7 @@ Partial Public Class Form1
                 strPort = Serial.Portas(i)
                 If strPort = "" Then
                 Else
-                    Dim itemPort As New ToolStripMenuItem
-                    itemPort = PortaSerialToolStripMenuItem.DropDownItems.Add(strPort)
+                    Dim itemPort As ToolStripMenuItem = PortaSerialToolStripMenuItem.DropDownItems.Add(strPort)
                     AddHandler itemPort.Click, AddressOf ConectaSerial
                     itemPort.Tag = strPort
                     itemPort.Checked = False
@@ -73,8 +72,7 @@ Partial Public Class Form1
             Next
             Me.PortaSerialToolStripMenuItem.DropDownItems(1).PerformClick()
         Else
-            Dim itemPort As New ToolStripMenuItem
-            itemPort = PortaSerialToolStripMenuItem.DropDownItems.Add("Nenhuma")
+            Dim itemPort As ToolStripMenuItem = PortaSerialToolStripMenuItem.DropDownItems.Add("Nenhuma")
             itemPort.Tag = strPort
             itemPort.Checked = False
             Me.PortaSerialToolStripMenuItem.DropDownItems(0).PerformClick()
@@ -387,9 +385,7 @@ Partial Public Class Form1
                 If Reg_BackUp = False Then Exit Do
             Loop While MsgBox("Aparentemente não foi efetuada a exportação dos dados, deseja tentar novamente ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes
 
-            Dim copy As New DataTable("Copia")
-
-            copy = Data_Eventos.Clone()
+            Dim copy As DataTable = Data_Eventos.Clone()
 
             For i = Data_Eventos.Rows.Count - 10000 To Data_Eventos.Rows.Count - 1
                 copy.ImportRow(Data_Eventos.Rows(i))

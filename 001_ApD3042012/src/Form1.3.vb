@@ -353,10 +353,10 @@ Partial Public Class Form1
         Dim Setor_l As String
         Setor_l = Data_CFG_Saidas_Reset.Rows(Saida - 1).Item("Setores")
         If Setor_l Is Nothing Then
-            GoTo PDS_line1400
+            Exit Sub
         End If
         If Setor_l.Length = 0 Then
-            GoTo PDS_line1400
+            Exit Sub
         End If
         ' The reset is logged once, before any trigger is cleared.
         Registra_Ap("Setores (" + Setor_l + ") resetados pela saida " + Data_CFG_Saidas.Rows(Saida - 1).Item("Nome"))
@@ -369,6 +369,5 @@ Partial Public Class Form1
             End If
             Disparos_D161(Entrada) = 0
         Next
-PDS_line1400:
     End Sub
 End Class

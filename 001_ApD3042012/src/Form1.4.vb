@@ -4,7 +4,6 @@ Imports System.Drawing.Printing
 Imports Microsoft.Win32
 Imports System.Data.OleDb
 Imports Microsoft.VisualBasic.PowerPacks
-Imports Microsoft.Reporting.WinForms
 Imports System.Security.Cryptography
 
 
@@ -145,7 +144,6 @@ Partial Public Class Form1
 
         Dim Pai As New ShapeContainer
 
-        Dim DTable As DataTable = Data_Setores
         Dim LinhaShp As New LineShape
         With LinhaShp
             .StartPoint = New Point(x1, y1)
@@ -161,7 +159,6 @@ Partial Public Class Form1
             ' The line is drawn on the currently selected panel, so call ApPainel first.
             Paineis(Painel_Sel).Picture.Controls.Add(Pai)
         End With
-        DTable = Nothing
     End Sub
 
     Public Sub ConectaSerial(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -2,8 +2,6 @@ Imports System.Math
 Imports System.Threading
 Imports System.Data.OleDb
 Imports Ap_D304_Com
-Imports System.Transactions
-Imports Microsoft.Reporting.WinForms
 Imports System.Data
 Imports System.Drawing.Printing
 Imports System.IO.Ports
@@ -63,7 +61,7 @@ Partial Public Class Form1
             End If
         End If
         If Serial.Dados(2) = 6 Then
-            If Serial.Dados(3).CompareTo(170) = 0 Then                          'Este é um registro de ocorrência
+            If Serial.Dados(3) = 170 Then                          'Este é um registro de ocorrência
                 Recebendo_Registros = 10
                 Dim Grau As Integer
                 R.Hora = Adj(Serial.Dados(6)) & ":" & Adj(Serial.Dados(5)) & ":" & Adj(Serial.Dados(4))
@@ -73,7 +71,7 @@ Partial Public Class Form1
                 Else
                     Grau = 0
                 End If
-                If Serial.Dados(10).CompareTo(255) = 0 And Serial.Dados(11).CompareTo(255) = 0 Then
+                If Serial.Dados(10) = 255 And Serial.Dados(11) = 255 Then
                     R.Evento = "Reset na central D162"
                     R.Grau = "CM"
                     Registra(R)
@@ -97,7 +95,7 @@ Partial Public Class Form1
                     End If
                 End If
                 TxProc(Processos.P_REGOK)
-            ElseIf Serial.Dados(3).CompareTo(1) = 0 Then
+            ElseIf Serial.Dados(3) = 1 Then
                 For i = 0 To 63
                     Saidas_Rx(i) = Serial.Dados(i + 4)
                 Next
@@ -107,7 +105,7 @@ Partial Public Class Form1
             End If
 
             Select Case Processo_PC
-                Case Is = 1
+                Case Processos.P_RESET
                     For i = 0 To 800
                         Disparos_D161(i) = 0
                         Sirenes_Ativas(i) = False
@@ -116,42 +114,42 @@ Partial Public Class Form1
                     Registra_Ap("Reset do aplicativo")                 'Reset e espera login do usuário
                     Serial.Transmite(END_MASTER & Chr(8) & Chr(Reset_Modo))
                     Processo_PC = 0
-                Case Is = 2
+                Case Processos.P_TX_CLOCK
                     Dado = BCD_Conv(Val(Format(DT, "ss"))) & BCD_Conv(Val(Format(DT, "mm"))) & BCD_Conv(Val(Format(DT, "HH"))) & BCD_Conv(Weekday(DT, vbSunday)) & BCD_Conv(Val(Format(DT, "dd"))) & BCD_Conv(Val(Format(DT, "MM"))) & BCD_Conv(Val(Format(DT, "yy")))
                     Serial.Transmite(END_MASTER & Chr(4) & Chr(0) & Chr(7) & Dado)
                     Processo_PC = 0
-                Case Is = 3
+                Case Processos.P_REGOK
                     Serial.Transmite(END_MASTER & Chr(7))
                     Processo_PC = 0
-                Case Is = 4
+                Case Processos.P_END_D161
                     Serial.Conv_Dword(D161_Endereco, 2)                                 'Muda o endereço de um D161
                     Serial.Transmite(END_MASTER & Chr(6) & "CHG" & Chr(Serial.Dword_H) & Chr(Serial.Dword_L))
                     Processo_PC = 0
-                Case Is = 5
+                Case Processos.P_ALL_ON
                     Dado = Space(32)
                     Dado = Dado.Replace(" ", Chr(255))
                     Serial.Transmite(END_MASTER & Chr(0) & Chr(0) & Chr(0) & " " & Dado)
                     Processo_PC = 0
-                Case Is = 6
+                Case Processos.P_ALL_OFF
                     Dado = Space(32)
                     Dado = Dado.Replace(" ", Chr(0))
                     Serial.Transmite(END_MASTER & Chr(0) & Chr(0) & Chr(0) & " " & Dado)
                     Processo_PC = 0
-                Case Is = 7
+                Case Processos.P_ALL_NA
                     Dado = Space(32)
                     Dado = Dado.Replace(" ", Chr(0))
                     Serial.Transmite(END_MASTER & Chr(0) & Chr(0) & Chr(64) & " " & Dado)
                     Processo_PC = 0
-                Case Is = 8
+                Case Processos.P_ALL_NF
                     Dado = Space(32)
                     Dado = Dado.Replace(" ", Chr(255))
                     Serial.Transmite(END_MASTER & Chr(0) & Chr(0) & Chr(64) & " " & Dado)
                     Processo_PC = 0
-                Case Is = 9
+                Case Processos.P_SETOR_ON
                     i = Int(Setor_selecionado / 8)
                     Serial.Transmite(END_MASTER & Chr(1) & Chr(0) & Chr(i) & Chr(1))
                     Processo_PC = 12
-                Case Is = 10
+                Case Processos.P_SETOR_OFF
                     i = Int(Setor_selecionado / 8)
                     Serial.Transmite(END_MASTER & Chr(1) & Chr(0) & Chr(i) & Chr(1))
                     Processo_PC = 13
@@ -159,7 +157,7 @@ Partial Public Class Form1
                     i = Int(Setor_selecionado / 8)
                     Serial.Transmite(END_MASTER & Chr(0) & Chr(0) & Chr(i) & Chr(1) & Dado_Setor)
                     Processo_PC = 0
-                Case Is = 14
+                Case Processos.P_Dis_Time
                     Serial.Transmite(END_MASTER & Chr(1) & Chr(0) & Chr(128) & Chr(25))
                     Processo_PC = 16
                 Case Is = 15
@@ -187,7 +185,7 @@ Partial Public Class Form1
                     End Select
                     Serial.Transmite(END_MASTER & Chr(1) & Conv_Int(Reg_Dis_Posicao) & " ")
                     Processo_PC = 17
-                Case Is = 18
+                Case Processos.P_Tx_Time
                     Dado = ""
                     For i = 0 To 9
                         Dado = Dado & Chr(CInt("&h" & Dis_Time(i).Substring(0, 2))) & Chr(CInt("&h" & Dis_Time(i).Substring(3, 2)))
@@ -251,52 +249,52 @@ Partial Public Class Form1
                             Reg_Dis_Posicao = 441
                     End Select
                     Serial.Transmite(END_MASTER & Chr(0) & Conv_Int(Reg_Dis_Posicao) & " " & Dado)
-                Case Is = 20
+                Case Processos.P_CTRL_OUT_ON
                     Serial.Transmite(END_MASTER & Chr(10) & Conv_Int(Saida_Ctrl) & Chr(1))
                     Processo_PC = 0
-                Case Is = 21
+                Case Processos.P_CTRL_OUT_OFF
                     Serial.Transmite(END_MASTER & Chr(10) & Conv_Int(Saida_Ctrl) & Chr(0))
                     Processo_PC = 0
-                Case Is = 22
+                Case Processos.P_RD_SAIDAS
                     Z = Reg_SetOut_Pos * 64 + 573
                     Serial.Transmite(END_MASTER & Chr(1) & Conv_Int(Z) & "@")
-                Case Is = 23
+                Case Processos.P_WR_SAIDAS
                     Dado = ""
                     For i = 0 To 63
                         Dado = Dado & Chr(Buffer_Setores_Saidas(Reg_SetOut_Pos * 64 + i))
                     Next
                     Serial.Transmite(END_MASTER & Chr(0) & Conv_Int(Reg_SetOut_Pos * 64 + 573) & "@" & Dado)
-                Case Is = 24
+                Case Processos.P_SAIDAS_OFF
                     Dado = ""
                     For i = 0 To 63
                         Dado = Dado & Chr(Saidas_Tx(i))
                     Next
                     Serial.Transmite(END_MASTER & Chr(11) & Dado)
                     Processo_PC = 0
-                Case Is = 25
+                Case Processos.P_SAIDAS_ON
                     Dado = ""
                     For i = 0 To 63
                         Dado = Dado & Chr(Saidas_Tx(i))
                     Next
                     Serial.Transmite(END_MASTER & Chr(12) & Dado)
                     Processo_PC = 0
-                Case Is = 26
+                Case Processos.P_MAX_D161_RD
                     Serial.Transmite(END_MASTER & Chr(1) & Conv_Int(4574) & Chr(2))
-                Case Is = 27
+                Case Processos.P_MAX_D161_WR
                     Registra_Ap("Quantidade máxima de D161 alterada para " & Max_D161)
                     Serial.Transmite(END_MASTER & Chr(0) & Conv_Int(4574) & Chr(2) & Conv_Int(Max_D161))
                     Processo_PC = 0
-                Case Is = 28
+                Case Processos.P_LIMPA_CENTRAL
                     Registra_Ap("Central limpa")                 'Reset e espera login do usuário
                     Dim A As Random = New Random
                     i = A.Next(0, 255)
                     Serial.Transmite(END_MASTER & Chr(0) & Conv_Int(4576) & Chr(1) & Chr(i))
-                    Processo_PC = 1
+                    Processo_PC = Processos.P_RESET
             End Select
         End If
-        If Serial.Dados(2).CompareTo(7) = 0 Then
+        If Serial.Dados(2) = 7 Then
             Select Case Processo_PC
-                Case Is = 18
+                Case Processos.P_Tx_Time
                     Reg_Dis_Proc = 0
                     Processo_PC = 19
                 Case Is = 19
@@ -305,18 +303,18 @@ Partial Public Class Form1
                         Processo_PC = 0
                         MsgBox("Configuração de setores Ok!", MsgBoxStyle.OkOnly + MsgBoxStyle.Information)
                     End If
-                Case Is = 23
+                Case Processos.P_WR_SAIDAS
                     Reg_SetOut_Pos += 1
                     If Reg_SetOut_Pos = 64 Then
                         SetOut_Com_Ok = True
                         Processo_PC = 0
                     End If
-                Case Is = 20
-                Case Is = 21
-                Case Is = 22
+                Case Processos.P_CTRL_OUT_ON
+                Case Processos.P_CTRL_OUT_OFF
+                Case Processos.P_RD_SAIDAS
 
             End Select
-        ElseIf Serial.Dados(2).CompareTo(8) = 0 Then
+        ElseIf Serial.Dados(2) = 8 Then
             Select Case Processo_PC
                 Case 12, 13
                     Dim Reg As Integer = Int(2 ^ (Setor_selecionado Mod 8))
@@ -403,7 +401,7 @@ Partial Public Class Form1
                             Reg_Dis_Proc = 10
                             Processo_PC = 0
                     End Select
-                Case Is = 22
+                Case Processos.P_RD_SAIDAS
                     For i = 0 To 63
                         Buffer_Setores_Saidas(Reg_SetOut_Pos * 64 + i) = Serial.Dados(i + 3)
                     Next
@@ -433,27 +431,25 @@ Partial Public Class Form1
                         SetOut_Com_Ok = True
                         Processo_PC = 0
                     End If
-                Case Is = 26
+                Case Processos.P_MAX_D161_RD
                     Max_D161 = Serial.Dados(3) * 256 + Serial.Dados(4)
                     Processo_PC = 0
-                Case 14, 15, 18, 19, 20, 21, 23, 24, 25
+                Case Processos.P_Dis_Time, 15, Processos.P_Tx_Time, 19, Processos.P_CTRL_OUT_ON, Processos.P_CTRL_OUT_OFF, Processos.P_WR_SAIDAS, Processos.P_SAIDAS_OFF, Processos.P_SAIDAS_ON
             End Select
-        ElseIf Serial.Dados(2).CompareTo(9) = 0 Then
+        ElseIf Serial.Dados(2) = 9 Then
             D161_Enderecado = True
             D161_Endereco = Serial.Dados(3) * 256 + Serial.Dados(4)
         End If
     End Sub
     Private Sub Registra(ByVal Reg As Registro)
         Try
-            Dim X As Date
             Dim DR As DataRow = Data_Eventos.NewRow
             DR.Item("Data") = Reg.Data
             DR.Item("Hora") = Reg.Hora
             DR.Item("Evento") = Reg.Evento
             DR.Item("Grau") = Reg.Grau
             DR.Item("Operador") = Log_User
-            X = Date.ParseExact(Reg.Data & " " & Reg.Hora, "dd/MM/yy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
-            DR.Item("Id") = X
+            DR.Item("Id") = Date.ParseExact(Reg.Data & " " & Reg.Hora, "dd/MM/yy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
             Data_Eventos.Rows.Add(DR)
             B_Registra = 50
         Catch ex As Exception
@@ -497,21 +493,20 @@ Partial Public Class Form1
     End Function
     Public Function Conv_Int(ByVal Dado As Integer) As String                           'Converte inteiro de 2 bytes para Char de dois e inverte a ordem do byte 
         Dim Buf As Byte() = BitConverter.GetBytes(Dado)
-        Dim Str As String = Chr(Buf(1)) & Chr(Buf(0))
-        Conv_Int = Str
+        Conv_Int = Chr(Buf(1)) & Chr(Buf(0))
     End Function
     Public Function TxProc(ByVal Processo) As Integer
         If Processo_PC = 0 Then
             Processo_PC = Processo
-            TO_Processo.Enabled = 0
-            Return (1)
+            TO_Processo.Enabled = False
+            Return 1
         Else
-            If TO_Processo.Enabled = 0 Then
+            If Not TO_Processo.Enabled Then
                 TO_Processo.Interval = 5000
-                TO_Processo.Enabled = 1
+                TO_Processo.Enabled = True
                 Processo_Repete = Processo
             End If
-            Return (0)
+            Return 0
         End If
     End Function
 End Class

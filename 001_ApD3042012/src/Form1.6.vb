@@ -1,7 +1,6 @@
 Imports System.IO.Ports
 Imports Microsoft.VisualBasic.PowerPacks
 Imports Microsoft.VisualBasic.FileIO.FileSystem
-Imports Microsoft.Reporting.WinForms
 Imports System.Net.Mail
 Imports System.Text
 

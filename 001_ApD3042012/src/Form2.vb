@@ -92,7 +92,6 @@ Public Class Form2
     Private Sub ToolStripButton2_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton2.Click
         Dim str As String
         Dim Erro As Integer
-        Dim Enderecado As Boolean
         Dim End_D161 As Integer
 
         Erro = 0
@@ -136,9 +135,7 @@ Public Class Form2
                             Form1.Tempo_Form_Aguarde = 4000
                             Form_Aguarde.ShowDialog()
 
-                            Enderecado = Form1.D161_Enderecado
-
-                            If Enderecado Then
+                            If Form1.D161_Enderecado Then
                                 MsgBox("O endereço " & Form1.D161_Endereco & " foi adicionado com sucesso, retire o jumper da placa para que entre na rede!", MsgBoxStyle.Information)
                             Else
                                 MsgBox("O endereço " & Form1.D161_Endereco & " não foi configurado no D161, verifique se o jumper END da placa esta fechado e se a rede RS485 esta integra.", MsgBoxStyle.Critical)
