@@ -9,8 +9,7 @@ Partial Public Class Form1
 
     ' Esta rotina gera uma string que representa o byte enviado como parâmetro
     Public Function BCD_Conv(ByVal Dado As Byte) As String
-        ' Packs a value from 0 to 99 as two BCD digits, so 45 becomes 4*16+5 = &H45. Int floors
-        ' the Double quotient.
+        ' Packs a value from 0 to 99 as two BCD digits, so 45 becomes 4*16+5 = &H45.
         BCD_Conv = Chr(Int(Dado / 10) * 16 + Dado Mod 10)
     End Function
 

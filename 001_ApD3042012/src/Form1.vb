@@ -15,10 +15,7 @@ Partial Public Class Form1
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' Try/Finally makes the base Dispose run even when disposing the component list throws.
         Try
-            ' The component list is only disposed on an explicit Dispose call, not during
-            ' finalization, when those objects may already be collected.
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
@@ -30,10 +27,6 @@ Partial Public Class Form1
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' These are Windows Forms timers, so their Tick handlers run on the UI thread and can touch
-    ''' controls directly, but a slow handler freezes the window.
-    ''' </summary>
     Friend WithEvents Timer_Clock As System.Windows.Forms.Timer
     Friend WithEvents TimerComD161 As System.Windows.Forms.Timer
     Friend WithEvents TO_Processo As System.Windows.Forms.Timer
@@ -133,10 +126,6 @@ Partial Public Class Form1
     Friend WithEvents Load_Projeto As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
 
-    ''' <summary>
-    ''' Fields without an initializer start at the type default: False for Boolean and 0 for
-    ''' Integer.
-    ''' </summary>
     Public Reg_BackUp As Boolean
     Public Max_D161 As Integer = 0
     Public B_Registra As Integer = 0
@@ -144,14 +133,8 @@ Partial Public Class Form1
     Public Recebendo_Registros As Integer = 0
     Public Reset_Modo As Integer = 0
     Public Sirene_on As Boolean
-    ''' <summary>
-    ''' VB bounds are inclusive upper limits, so this holds 1001 flags, indices 0 to 1000.
-    ''' </summary>
     Public Sirenes_Ativas(1000) As Boolean
     Private Painel As PainelBasico
-    ''' <summary>
-    ''' 201 panel slots, indices 0 to 200.
-    ''' </summary>
     Friend Paineis(200) As PainelBasico
     Private Painel_Sel As Integer
     ''' <summary>
@@ -219,9 +202,6 @@ Partial Public Class Form1
     Public Disparos_D161(800) As Integer
     Public D161_Endereco As Integer
     Public D161_Enderecado As Boolean
-    ''' <summary>
-    ''' String array elements start as Nothing, not as the empty string that Str_Email gets.
-    ''' </summary>
     Public Dis_Time(10) As String
     Public Dis_Day(5) As Byte
     ''' <summary>
@@ -231,9 +211,6 @@ Partial Public Class Form1
     Public Reg_Dis_Proc As Integer
     Public Reg_Dis_Posicao As Integer
     Public D161_Eventos(800) As Integer
-    ''' <summary>
-    ''' 4097 bytes, indices 0 to 4096.
-    ''' </summary>
     Public Buffer_Setores_Saidas(4096) As Byte
     ''' <summary>
     ''' 501 rows of 5 columns, 2505 integers in all. Demo_saidas_prog has the same shape.
@@ -265,10 +242,6 @@ Partial Public Class Form1
     Private Demo_saidas(64) As Byte
     Private Demo_saidas_prog(500, 4) As Integer
 
-    ''' <summary>
-    ''' Field initializers run before this body, so every DataTable and file path already exists
-    ''' when InitializeComponent builds the controls.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
     End Sub

@@ -111,8 +111,7 @@ Public Class Form4
     End Sub
 
     Private Sub DataGridView1_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGridView1.SelectionChanged, DataGridView2.SelectionChanged, DataGridView3.SelectionChanged, DataGridView4.SelectionChanged, DataGridView5.SelectionChanged
-        ' sender is Object and is used late-bound, which needs Option Strict Off. Clearing the
-        ' selection keeps cells from staying highlighted.
+        ' Clearing the selection keeps cells from staying highlighted.
         If sender.SelectedCells.Count > 0 Then
             sender.SelectedCells(0).Selected = False
         End If

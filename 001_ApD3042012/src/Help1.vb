@@ -125,8 +125,7 @@ Partial Public Class Help1
 
     Private Sub Help1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Only direct children of the form are visited, so only the page panels get docked; a
-        ' panel nested inside a page keeps its layout. The ctrl variable is typed Object, so Dock
-        ' is resolved at run time.
+        ' panel nested inside a page keeps its layout.
         For Each ctrl As Object In Controls
             If TypeOf ctrl Is Panel Then
                 ctrl.Dock = DockStyle.Fill
